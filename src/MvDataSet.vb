@@ -1,0 +1,2 @@
+Partial Class MvDataSet
+End Class
