@@ -8,12 +8,14 @@ Partial Public Class FormInterface
     Public connectionPaused As Boolean = False 'set true if form disconnect without leaving connected
     Public disconnected As Boolean = False
     Public loading As Boolean = False
-    Dim uiPresent As Boolean = False
-    Dim runningFwd As Boolean = False
-    Dim runningRev As Boolean = False
+    Friend uiPresent As Boolean = False
+    Friend runningFwd As Boolean = False
+    Friend runningRev As Boolean = False
 
     'trend plot window variables
-    Dim plotCount As Integer = 0
+    Friend plotCount As Integer = 0
+    Dim parallelInverterCount As Integer = -1 'getParallelInverterCount() of this connection, -1 until read
+    Dim clickedItem As ListViewItem 'meter row right-clicked when ContextMenuStrip_meters opened
     Dim threadMisses As Integer = -1
     Dim connectedDuration As Integer = 0
     Dim scanTime As Integer = 0
@@ -25,7 +27,7 @@ Partial Public Class FormInterface
     Public faultScanRate As Integer = 5000 'Faults polling rate for events windows
     Dim animationInterval As Integer = 1000
     Dim runAnimation As Boolean = True
-    Dim faultView As faultLogType = faultLogType.standard
+    Friend faultView As faultLogType = faultLogType.standard
 
     'Checkout / acceptance test procedure variables
     Dim runImportLoop As Boolean = False

@@ -308,6 +308,7 @@ Partial Public Class FormInterface
             changeText(lblConnection, "Connected")
             changeBackColor(lblConnection, Color.LimeGreen)
             connectionStatus = connectionState.connected
+            parallelInverterCount = -1
         Else
             'do nothing
         End If
@@ -331,7 +332,7 @@ Partial Public Class FormInterface
         End If
     End Sub
 
-    Private Sub ConnectionContextMenuStrip_Opening(sender As Windows.Forms.ToolStripMenuItem, e As System.EventArgs)
+    Private Sub ConnectionContextMenuStrip_Opening(sender As Windows.Forms.ToolStripMenuItem, e As System.EventArgs) Handles ConnectionToolStripMenuItem.DropDownOpened
         ' Connect is enabled only when idle. In the failure state, Disconnect is offered so the
         ' session can be closed first.
         If connectionStatus = connectionState.idle Then

@@ -13,7 +13,7 @@ Partial Public Class FormInterface
 	''' in the drive. Otherwise both addresses are shown so the technician can see which one
 	''' differs.
 	''' </summary>
-	Private Sub btnSpeedSet_Click(sender As Object, e As EventArgs)
+	Private Sub btnSpeedSet_Click(sender As Object, e As EventArgs) Handles btnSpeedSet.Click
 		Try
 			Dim myIPmatch As Boolean = CheckControllerIP()
 			If myIPmatch Then
@@ -58,7 +58,7 @@ Partial Public Class FormInterface
 	''' The run command is refused while the fault reset button is shown. It is also skipped
 	''' unless the running tag has a value that reports stopped.
 	''' </summary>
-	Private Sub btnMxStart_Click(sender As Object, e As EventArgs)
+	Private Sub btnMxStart_Click(sender As Object, e As EventArgs) Handles btnMxStart.Click
 		If BtnMxFaultReset.Visible Then
 			MsgBox("Device Faulted, cannot send run command")
 			Exit Sub
@@ -85,7 +85,7 @@ Partial Public Class FormInterface
 			End If
 		End If
 	End Sub
-	Private Sub btnMxStop_Click(sender As Object, e As EventArgs)
+	Private Sub btnMxStop_Click(sender As Object, e As EventArgs) Handles btnMxStop.Click
 		' The stop command acts only when the running tag reports that the drive is running.
 		If Not IsNothing(mxRunning.tag.Value) AndAlso mxRunning.tag.Value Then
 			If Not mxCmdRun.tag.Value Then
@@ -293,7 +293,7 @@ Partial Public Class FormInterface
 	''' Exactly one rate item is checked when getScanRate matches a listed value. An unlisted
 	''' value leaves all of them unchecked.
 	''' </summary>
-	Private Sub scanRate_Opening(sender As ToolStripMenuItem, e As EventArgs)
+	Private Sub scanRate_Opening(sender As ToolStripMenuItem, e As EventArgs) Handles ScanRateToolStripMenuItem.DropDownOpening
 		Dim rate As String = getScanRate()
 		If rate = "25" Then
 			MsToolStripMenuItem25.Checked = True
@@ -443,7 +443,7 @@ Partial Public Class FormInterface
 	''' <summary>
 	''' When getView() returns 1, every sort item is disabled.
 	''' </summary>
-	Private Sub AdvancedToolStripMenuItem_Opening(sender As System.Windows.Forms.ToolStripMenuItem, e As System.EventArgs)
+	Private Sub AdvancedToolStripMenuItem_Opening(sender As System.Windows.Forms.ToolStripMenuItem, e As System.EventArgs) Handles DataToolStripMenuItem.DropDownOpening
 		If getView() = 1 Then
 			SortToolStripMenuItem.Enabled = False
 			UndoSortToolStripMenuItem.Enabled = False
@@ -511,6 +511,15 @@ Partial Public Class FormInterface
 		plotWindow = newForm
 		plotCount += 1
 	End Sub
+	''' <summary>
+	''' Parallel Drive and its separator show only for a drive with parallel inverters. The count is
+	''' read once per connection (displayConnected clears it), since reading it may poll the drive.
+	''' </summary>
+	Private Sub TrendToolStripMenuItem_DropDownOpened(sender As Object, e As EventArgs) Handles TrendToolStripMenuItem.DropDownOpened
+		If parallelInverterCount < 0 Then parallelInverterCount = getParallelInverterCount()
+		DriveParallelHMIToolStripMenuItem.Visible = parallelInverterCount > 0
+		ToolStripSeparator4.Visible = parallelInverterCount > 0
+	End Sub
 	Private Sub VoltageToolStripMenuItem1_Click(sender As System.Object, e As System.EventArgs) Handles VoltageToolStripMenuItem1.Click
 		' The window is built for as many inverters as getParallelInverterCount returns.
 		Dim inverterCount As Integer = getParallelInverterCount()
@@ -540,10 +549,10 @@ Partial Public Class FormInterface
 		plotWindow = newWindow
 		plotCount += 1
 	End Sub
-	Private Sub CreateHMIFilesToolStripMenuItem_Click(sender As System.Object, e As System.EventArgs)
+	Private Sub CreateHMIFilesToolStripMenuItem_Click(sender As System.Object, e As System.EventArgs) Handles CreateHMIFilesToolStripMenuItem.Click
 		saveToHMIText(Me)
 	End Sub
-	Private Sub TESTToolStripMenuItem_Click(sender As System.Object, e As System.EventArgs)
+	Private Sub TESTToolStripMenuItem_Click(sender As System.Object, e As System.EventArgs) Handles TESTToolStripMenuItem.Click
 		' The label is refreshed from loopConnection each time this menu is clicked.
 		If loopConnection Then
 			DisconnectLoopToolStripMenuItem.Text = "Stop Disconnect Loop"

@@ -110,7 +110,7 @@ Partial Public Class FormInterface
         readGroup2.AddTag(firstTag)
         firstListViewItem.Tag = firstTag
         Dim tagHolder As New bcTagHolder(firstTag)
-        tagHolder.setUpdate(AddressOf handleUpdate, New Object() {firstListViewItem}, "", 0)
+        tagHolder.setUpdate(AddressOf tagChanged, New Object() {firstListViewItem}, "", 0)
         ' Repeat clicks keep the first list item registered for 40101.
         If (Not allTags.ContainsKey("40101")) Then
             allTags.Add("40101", firstListViewItem)

@@ -42,7 +42,7 @@ Public Class FormSearch
         If CheckBoxParam.Checked Then
             For i = 0 To listForm.tcParameters.TabPages.Count - 1
                 ' getListView takes a 1-based page number, hence i + 1.
-                Dim list As bcView = listForm.getListView(i + 1, bcViewItem.itemType.Parameters)
+                Dim list As bcView = listForm.getListView(i + 1, bcViewItem.itemType.Parameter)
                 For Each item As bcViewItem In list.Items
                     Dim description As String = item.SubItems(bcViewItem.index_description).Text
                     Dim reg As String = item.getRegister
@@ -88,7 +88,7 @@ Public Class FormSearch
         Dim headerMeter As Boolean = False
         If CheckBoxMeter.Checked Then
             For i = 0 To listForm.tcMeters.TabPages.Count - 1
-                Dim list As bcView = listForm.getListView(i + 1, bcViewItem.itemType.Meters)
+                Dim list As bcView = listForm.getListView(i + 1, bcViewItem.itemType.Meter)
                 For Each item As bcViewItem In list.Items
                     Dim description As String = item.SubItems(bcViewItem.index_description).Text
                     Dim reg As String = item.getRegister
@@ -167,12 +167,12 @@ Public Class FormSearch
                 Exit Sub
             End If
             Select Case item.type
-                Case bcViewItem.itemType.Parameters
+                Case bcViewItem.itemType.Parameter
                     listForm.tcLists.SelectTab(0)
                     ' The item page is 1-based and SelectTab is 0-based. Tab 0 of tcLists holds
                     ' parameters and tab 1 meters.
                     listForm.tcParameters.SelectTab(item.page - 1)
-                Case bcViewItem.itemType.Meters
+                Case bcViewItem.itemType.Meter
                     listForm.tcLists.SelectTab(1)
                     listForm.tcMeters.SelectTab(item.page - 1)
             End Select
@@ -204,10 +204,10 @@ Public Class FormSearch
                 Dim item As bcViewItem = ListView1.Items(1).Tag
                 Dim list As bcView = item.ListView
                 Select Case item.type
-                    Case bcViewItem.itemType.Parameters
+                    Case bcViewItem.itemType.Parameter
                         listForm.tcLists.SelectTab(0)
                         listForm.tcParameters.SelectTab(item.page - 1)
-                    Case bcViewItem.itemType.Meters
+                    Case bcViewItem.itemType.Meter
                         listForm.tcLists.SelectTab(1)
                         listForm.tcMeters.SelectTab(item.page - 1)
                 End Select

@@ -423,9 +423,9 @@ Public Class FormTrend
         cboChart.Items.Add("Hide")
 
         If getConnection() = "0" Then
-            connectionName = "    " & getTCPSettings(0)
+            connectionName = "    " & getTCPSettings()(0)
         Else
-            connectionName = "      Node " & getSerialSettings(0)
+            connectionName = "      Node " & getSerialSettings()(0)
         End If
 
         Me.Text = captureName & connectionName
@@ -522,9 +522,9 @@ Public Class FormTrend
         End Select
 
         If getConnection() = "0" Then
-            connectionName = "    " & getTCPSettings(0)
+            connectionName = "    " & getTCPSettings()(0)
         Else
-            connectionName = "      Node " & getSerialSettings(0)
+            connectionName = "      Node " & getSerialSettings()(0)
         End If
 
         Me.Text = captureName & connectionName

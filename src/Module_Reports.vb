@@ -1296,6 +1296,17 @@ Module Module_Reports
     End Sub
 
     ''' <summary>
+    ''' Values are the device index used everywhere (getDeviceFullString).
+    ''' </summary>
+    Public Enum deviceType
+        mVDV = 0
+        mVSS = 1
+        srSS = 2
+        SGDV = 3
+        st = 4
+    End Enum
+
+    ''' <summary>
     ''' -1 means use the connected device type from getDevice. Unknown types give an empty title.
     ''' </summary>
     Public Function getDeviceReportTitle(Optional device As Integer = -1) As String

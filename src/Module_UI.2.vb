@@ -2,19 +2,7 @@ Imports INGEAR.NET.MBLINK
 
 Partial Module Module_UI
 
-    Public mxCmdUnfreeze As bcTagHolder,
-        mxRelay7 As bcTagHolder,
-        mxRelay8 As bcTagHolder,
-        mxCmdFaultReset As bcTagHolder,
-        mxCmd As bcTagHolder,
-        mxRelays As bcTagHolder,
-        mxRelay1 As bcTagHolder,
-        mxRelay2 As bcTagHolder,
-        mxRelay3 As bcTagHolder,
-        mxRelay4 As bcTagHolder,
-        mxRelay5 As bcTagHolder,
-        mxRelay6 As bcTagHolder,
-        mxRunning As bcTagHolder
+    Public mxCmdUnfreeze As bcTagHolder
 
     ''' <summary>
     ''' Each call assigns new holders to the module fields, registers every tag in one of three read
@@ -71,31 +59,31 @@ Partial Module Module_UI
             ' Relay indicators show green when the bit is set and dark grey when it is clear.
             mxRelay1.onColor = Color.Green
             mxRelay1.offColor = Color.DarkGray
-            mxRelay1.setUpdate(AddressOf vCaRelay1, New Object() {.lblCaRelay1}, "", 0)
+            mxRelay1.setUpdate(AddressOf updateBackColor, New Object() {.lblCaRelay1}, "", 0)
 
             mxRelay3.onColor = Color.Green
             mxRelay3.offColor = Color.DarkGray
-            mxRelay3.setUpdate(AddressOf vCaRelay3, New Object() {.lblCaRelay3}, "", 0)
+            mxRelay3.setUpdate(AddressOf updateBackColor, New Object() {.lblCaRelay3}, "", 0)
 
             mxRelay4.onColor = Color.Green
             mxRelay4.offColor = Color.DarkGray
-            mxRelay4.setUpdate(AddressOf vCaRelay4, New Object() {.lblCaRelay4}, "", 0)
+            mxRelay4.setUpdate(AddressOf updateBackColor, New Object() {.lblCaRelay4}, "", 0)
 
             mxRelay5.onColor = Color.Green
             mxRelay5.offColor = Color.DarkGray
-            mxRelay5.setUpdate(AddressOf vCaRelay5, New Object() {.lblCaRelay5}, "", 0)
+            mxRelay5.setUpdate(AddressOf updateBackColor, New Object() {.lblCaRelay5}, "", 0)
 
             mxRelay6.onColor = Color.Green
             mxRelay6.offColor = Color.DarkGray
-            mxRelay6.setUpdate(AddressOf vCaRelay6, New Object() {.lblCaRelay6}, "", 0)
+            mxRelay6.setUpdate(AddressOf updateBackColor, New Object() {.lblCaRelay6}, "", 0)
 
             mxRelay7.onColor = Color.Green
             mxRelay7.offColor = Color.DarkGray
-            mxRelay7.setUpdate(AddressOf vCaRelay7, New Object() {.lblCaRelay7}, "", 0)
+            mxRelay7.setUpdate(AddressOf updateBackColor, New Object() {.lblCaRelay7}, "", 0)
 
             mxRelay8.onColor = Color.Green
             mxRelay8.offColor = Color.DarkGray
-            mxRelay8.setUpdate(AddressOf vCaRelay8, New Object() {.lblCaRelay8}, "", 0)
+            mxRelay8.setUpdate(AddressOf updateBackColor, New Object() {.lblCaRelay8}, "", 0)
 
             Dim V1 As New bcTagHolder("40103", MBLink.Tag.ATOMIC.Reg_64bit_float, 1)
             basics.AddTag(V1.tag)
@@ -118,12 +106,12 @@ Partial Module Module_UI
 
             ' The unit text passed here is "V" for the three voltages and "A" for the three
             ' currents.
-            V1.setUpdate(AddressOf vCaV1, New Object() {.lblCaV1}, "V", 0)
-            V2.setUpdate(AddressOf vCaV2, New Object() {.lblCaV2}, "V", 0)
-            V3.setUpdate(AddressOf vCaV3, New Object() {.lblCaV3}, "V", 0)
-            I1.setUpdate(AddressOf vCaI1, New Object() {.lblCaI1}, "A", 0)
-            I2.setUpdate(AddressOf vCaI2, New Object() {.lblCaI2}, "A", 0)
-            I3.setUpdate(AddressOf vCaI3, New Object() {.lblCaI3}, "A", 0)
+            V1.setUpdate(AddressOf updateText, New Object() {.lblCaV1}, "V", 0)
+            V2.setUpdate(AddressOf updateText, New Object() {.lblCaV2}, "V", 0)
+            V3.setUpdate(AddressOf updateText, New Object() {.lblCaV3}, "V", 0)
+            I1.setUpdate(AddressOf updateText, New Object() {.lblCaI1}, "A", 0)
+            I2.setUpdate(AddressOf updateText, New Object() {.lblCaI2}, "A", 0)
+            I3.setUpdate(AddressOf updateText, New Object() {.lblCaI3}, "A", 0)
 
             relayGroup.AddTag(mxRunning.tag)
 
@@ -138,13 +126,13 @@ Partial Module Module_UI
             ' The alarm, fault and running indicators get only an on colour here, with no off
             ' colour set.
             NOcommonFault.onColor = Color.Yellow
-            NOcommonFault.setUpdate(AddressOf vCaAlarm, New Object() {.lblAlarmMxCa}, "", 0)
+            NOcommonFault.setUpdate(AddressOf updateBackColor, New Object() {.lblAlarmMxCa}, "", 0)
 
             faultAnyHiLvl.onColor = Color.Red
-            faultAnyHiLvl.setUpdate(AddressOf vCaFault, New Object() {.lblFaultedMxCa_high}, "", 0)
+            faultAnyHiLvl.setUpdate(AddressOf updateVisible, New Object() {.lblFaultedMxCa_high}, "", 0)
 
             mxRunning.onColor = Color.LimeGreen
-            mxRunning.setUpdate(AddressOf vCaRunning, New Object() {.lblRunningMxCa}, "", 0)
+            mxRunning.setUpdate(AddressOf updateBackColor, New Object() {.lblRunningMxCa}, "", 0)
 
         End With
 

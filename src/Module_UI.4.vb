@@ -119,12 +119,12 @@ Partial Module Module_UI
             uigroup.AddTag(drvsecondholder.tag)
 
             'status
-            drvyearholder.setUpdate(AddressOf updateLabel, New Object() {f.lblDriveYear})
-            drvmonthholder.setUpdate(AddressOf updateLabel, New Object() {f.lblDriveMonth})
-            drvdayholder.setUpdate(AddressOf updateLabel, New Object() {f.lblDriveDay})
-            drvhourholder.setUpdate(AddressOf updateLabel, New Object() {f.lblDriveHour})
-            drvminuteholder.setUpdate(AddressOf updateLabel, New Object() {f.lblDriveMinute})
-            drvsecondholder.setUpdate(AddressOf updateLabel, New Object() {f.lblDriveSecond})
+            drvyearholder.setUpdate(AddressOf updateTimeText, New Object() {f.lblDriveYear})
+            drvmonthholder.setUpdate(AddressOf updateTimeText, New Object() {f.lblDriveMonth})
+            drvdayholder.setUpdate(AddressOf updateTimeText, New Object() {f.lblDriveDay})
+            drvhourholder.setUpdate(AddressOf updateTimeText, New Object() {f.lblDriveHour})
+            drvminuteholder.setUpdate(AddressOf updateTimeText, New Object() {f.lblDriveMinute})
+            drvsecondholder.setUpdate(AddressOf updateTimeText, New Object() {f.lblDriveSecond})
 
 
         Catch ex As Exception
@@ -250,17 +250,17 @@ Partial Module Module_UI
 
                         ' Current is bound to the whole row. The other values go to subitems 1 to
                         ' 7, in the same order as the placeholder columns.
-                        b4Current.setUpdate(AddressOf updateLabel, New Object() {row})
-                        b5Voltage.setUpdate(AddressOf updateLabel, New Object() {row.SubItems(1)})
+                        b4Current.setUpdate(AddressOf updateCellGeneralFault, New Object() {row})
+                        b5Voltage.setUpdate(AddressOf updateCellCap, New Object() {row.SubItems(1)})
 
 
-                        b6PowerFactor.setUpdate(AddressOf updateLabel, New Object() {row.SubItems(2)})
-                        b8Temperature.setUpdate(AddressOf updateLabel, New Object() {row.SubItems(3)})
-                        b9Speed.setUpdate(AddressOf updateLabel, New Object() {row.SubItems(4)})
+                        b6PowerFactor.setUpdate(AddressOf updateCellCap, New Object() {row.SubItems(2)})
+                        b8Temperature.setUpdate(AddressOf updateCell5Volts, New Object() {row.SubItems(3)})
+                        b9Speed.setUpdate(AddressOf updateCell15Volts, New Object() {row.SubItems(4)})
 
-                        b10BypassContactor.setUpdate(AddressOf updateLabel, New Object() {row.SubItems(5)})
-                        b11Pwb.setUpdate(AddressOf updateLabel, New Object() {row.SubItems(6)})
-                        b12Isolation.setUpdate(AddressOf updateLabel, New Object() {row.SubItems(7)})
+                        b10BypassContactor.setUpdate(AddressOf updateCellIGBTTemp, New Object() {row.SubItems(5)})
+                        b11Pwb.setUpdate(AddressOf updateCellIGBTTemp, New Object() {row.SubItems(6)})
+                        b12Isolation.setUpdate(AddressOf updateCellPWBTemp, New Object() {row.SubItems(7)})
 
                         ' With UseItemStyleForSubItems off, each subitem uses its own font and
                         ' colours, so they are set one by one.
@@ -320,21 +320,21 @@ Partial Module Module_UI
                         w10WarningMBCommLoss.invokeObject = faultcontrols
                         w8WarningDCBusVoltage.invokeObject = faultcontrols
 
-                        w0WarningKWHC.setUpdate(AddressOf toggleWarning, New Object() {warningrow.SubItems(1)})
-                        w1WarningWaterflow.setUpdate(AddressOf toggleWarning, New Object() {warningrow.SubItems(2)})
-                        w2WarningPriCoolingFanfault.setUpdate(AddressOf toggleWarning, New Object() {warningrow.SubItems(3)})
-                        w6WarningInternalCombinationTemp.setUpdate(AddressOf toggleWarning, New Object() {warningrow.SubItems(4)})
+                        w0WarningKWHC.setUpdate(AddressOf updateSpecificCellFault, New Object() {warningrow.SubItems(1)})
+                        w1WarningWaterflow.setUpdate(AddressOf updateSpecificCellFault, New Object() {warningrow.SubItems(2)})
+                        w2WarningPriCoolingFanfault.setUpdate(AddressOf updateSpecificCellFault, New Object() {warningrow.SubItems(3)})
+                        w6WarningInternalCombinationTemp.setUpdate(AddressOf updateSpecificCellFault, New Object() {warningrow.SubItems(4)})
 
-                        w4WarningPWBTemp.setUpdate(AddressOf toggleWarning, New Object() {warningrow.SubItems(5)})
-                        w5WarningPWBFault.setUpdate(AddressOf toggleWarning, New Object() {warningrow.SubItems(6)})
+                        w4WarningPWBTemp.setUpdate(AddressOf updateSpecificCellFault, New Object() {warningrow.SubItems(5)})
+                        w5WarningPWBFault.setUpdate(AddressOf updateSpecificCellFault, New Object() {warningrow.SubItems(6)})
 
-                        w3WarningInternalCombPres.setUpdate(AddressOf toggleWarning, New Object() {warningrow.SubItems(7)})
-                        w7WarningPhaseLoss.setUpdate(AddressOf toggleWarning, New Object() {warningrow.SubItems(8)})
+                        w3WarningInternalCombPres.setUpdate(AddressOf updateSpecificCellFault, New Object() {warningrow.SubItems(7)})
+                        w7WarningPhaseLoss.setUpdate(AddressOf updateSpecificCellFault, New Object() {warningrow.SubItems(8)})
 
-                        w9WarningIsolationFault.setUpdate(AddressOf toggleWarning, New Object() {warningrow.SubItems(9)})
-                        w10WarningMBCommLoss.setUpdate(AddressOf toggleWarning, New Object() {warningrow.SubItems(10)})
+                        w9WarningIsolationFault.setUpdate(AddressOf updateSpecificCellFault, New Object() {warningrow.SubItems(9)})
+                        w10WarningMBCommLoss.setUpdate(AddressOf updateSpecificCellFault, New Object() {warningrow.SubItems(10)})
 
-                        w8WarningDCBusVoltage.setUpdate(AddressOf toggleWarning, New Object() {warningrow.SubItems(11)})
+                        w8WarningDCBusVoltage.setUpdate(AddressOf updateSpecificCellFault, New Object() {warningrow.SubItems(11)})
 
                         For Each Item As ListViewItem.ListViewSubItem In warningrow.SubItems
 

@@ -346,11 +346,11 @@ Partial Module Module_UI
                 UIobj.Invoke(New Action(Of bcTagHolder, EventArgs)(AddressOf updateCommand), th, e)
                 Exit Sub
             End If
-            ' The search does not look into nested children, so each panel and button must sit
-            ' directly in its parent. If one is missing, indexing throws, the catch swallows it
+            ' The panels are found anywhere on the form (they sit in pnlMvDrive), each button
+            ' directly in its panel. If one is missing, indexing throws, the catch swallows it
             ' and no button changes.
-            Dim PnlStartStop As Panel = CType(UIobj.Controls.Find("PnlStartStop", False)(0), Panel)
-            Dim pnlFwdRev As Panel = CType(UIobj.Controls.Find("pnlFwdRev", False)(0), Panel)
+            Dim PnlStartStop As Panel = CType(UIobj.Controls.Find("PnlStartStop", True)(0), Panel)
+            Dim pnlFwdRev As Panel = CType(UIobj.Controls.Find("pnlFwdRev", True)(0), Panel)
             Dim BtnStart As Button = CType(PnlStartStop.Controls.Find("BtnStart", False)(0), Button)
             Dim BtnStop As Button = CType(PnlStartStop.Controls.Find("btnStop", False)(0), Button)
             Dim BtnFwd As Button = CType(pnlFwdRev.Controls.Find("BtnFwd", False)(0), Button)

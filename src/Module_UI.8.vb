@@ -50,6 +50,19 @@ Partial Module Module_UI
         End Try
 
     End Sub
+    'Legacy fault log: its row has no Code column, so the Fault column shows name and code
+    Public Sub updateFaults(th As bcTagHolder, Optional e As EventArgs = Nothing)
+        If programClosing Then Return
+        Try
+            Dim vi As bcViewSubItem = th.UIObjects(0)
+            If th.tag.QualityCode = 192 Then
+                changeText(vi.listView, vi, GetFaultName(th.tag.Value) & " (" & th.tag.Value & ")")
+            End If
+        Catch ex As Exception
+
+        End Try
+
+    End Sub
     Public Sub TagSystemStateChanged(th As bcTagHolder, Optional e As EventArgs = Nothing)
         If programClosing Then Return
         Try

@@ -129,13 +129,13 @@ Partial Module Module_UI
 
                 ' Each holder is told which update routine to run, which controls to update, and
                 ' the unit text.
-                mxI1.setUpdate(AddressOf mxI1.updateCurrent, New Object() {f.LblMxI1}, "A", 0)
-                mxI2.setUpdate(AddressOf mxI2.updateCurrent, New Object() {f.LblMxI2}, "A", 0)
-                mxI3.setUpdate(AddressOf mxI3.updateCurrent, New Object() {f.LblMxI3}, "A", 0)
+                mxI1.setUpdate(AddressOf updateText, New Object() {f.LblMxI1}, "A", 0)
+                mxI2.setUpdate(AddressOf updateText, New Object() {f.LblMxI2}, "A", 0)
+                mxI3.setUpdate(AddressOf updateText, New Object() {f.LblMxI3}, "A", 0)
 
-                mxV1.setUpdate(AddressOf mxV1.updateVoltage, New Object() {f.LblMxV1}, "V", 0)
-                mxV2.setUpdate(AddressOf mxV2.updateVoltage, New Object() {f.LblMxV2}, "V", 0)
-                mxV3.setUpdate(AddressOf mxV3.updateVoltage, New Object() {f.LblMxV3}, "V", 0)
+                mxV1.setUpdate(AddressOf updateText, New Object() {f.LblMxV1}, "V", 0)
+                mxV2.setUpdate(AddressOf updateText, New Object() {f.LblMxV2}, "V", 0)
+                mxV3.setUpdate(AddressOf updateText, New Object() {f.LblMxV3}, "V", 0)
 
                 Dim mxStatRdy As New bcTagHolder("40021.1", MBLink.Tag.ATOMIC.DISCRETE_INPUT, 1)
                 read.AddTag(mxStatRdy.tag)
@@ -174,44 +174,44 @@ Partial Module Module_UI
                 mxStatRdy.onColor = Color.LimeGreen
                 mxStatAlarm.onColor = Color.Yellow
                 mxStatLockout.onColor = Color.Red
-                mxStatRdy.setUpdate(AddressOf mxStatRdy.updateBooleanLabel, New Object() {f.lblReadyMx}, "", 0)
-                mxStatAlarm.setUpdate(AddressOf mxStatAlarm.updateBooleanLabel, New Object() {f.lblAlarmMx}, "", 0)
-                mxStatLockout.setUpdate(AddressOf mxStatLockout.updateBooleanLabel, New Object() {f.lblLockoutMx}, "", 0)
+                mxStatRdy.setUpdate(AddressOf updateBackColor, New Object() {f.lblReadyMx}, "", 0)
+                mxStatAlarm.setUpdate(AddressOf updateBackColor, New Object() {f.lblAlarmMx}, "", 0)
+                mxStatLockout.setUpdate(AddressOf updateBackColor, New Object() {f.lblLockoutMx}, "", 0)
 
                 mxRelay1.onColor = Color.Green
                 mxRelay1.offColor = Color.DarkGray
-                mxRelay1.setUpdate(AddressOf mxRelay1.updateBooleanLabel, New Object() {f.lblRelay1}, "", 0)
+                mxRelay1.setUpdate(AddressOf updateBackColor, New Object() {f.lblRelay1}, "", 0)
                 mxRelay2.onColor = Color.Green
                 mxRelay2.offColor = Color.DarkGray
-                mxRelay2.setUpdate(AddressOf mxRelay2.updateBooleanLabel, New Object() {f.lblRelay2}, "", 0)
+                mxRelay2.setUpdate(AddressOf updateBackColor, New Object() {f.lblRelay2}, "", 0)
                 mxRelay3.onColor = Color.Green
                 mxRelay3.offColor = Color.DarkGray
-                mxRelay3.setUpdate(AddressOf mxRelay3.updateBooleanLabel, New Object() {f.lblRelay3}, "", 0)
+                mxRelay3.setUpdate(AddressOf updateBackColor, New Object() {f.lblRelay3}, "", 0)
                 mxRelay4.onColor = Color.Green
                 mxRelay4.offColor = Color.DarkGray
-                mxRelay4.setUpdate(AddressOf mxRelay4.updateBooleanLabel, New Object() {f.lblRelay4}, "", 0)
+                mxRelay4.setUpdate(AddressOf updateBackColor, New Object() {f.lblRelay4}, "", 0)
                 mxRelay5.onColor = Color.Green
                 mxRelay5.offColor = Color.DarkGray
-                mxRelay5.setUpdate(AddressOf mxRelay5.updateBooleanLabel, New Object() {f.lblRelay5}, "", 0)
+                mxRelay5.setUpdate(AddressOf updateBackColor, New Object() {f.lblRelay5}, "", 0)
                 mxRelay6.onColor = Color.Green
                 mxRelay6.offColor = Color.DarkGray
-                mxRelay6.setUpdate(AddressOf mxRelay6.updateBooleanLabel, New Object() {f.lblRelay6}, "", 0)
+                mxRelay6.setUpdate(AddressOf updateBackColor, New Object() {f.lblRelay6}, "", 0)
 
                 ' The fault bit drives both the label and the reset button, so the button follows
                 ' the fault state on every poll.
-                mxStatFault.setUpdate(AddressOf mxStatFault.updateBooleanLabel, New Object() {f.lblFaultedMx_high, f.BtnMxFaultReset}, "", 0)
+                mxStatFault.setUpdate(AddressOf updateVisible, New Object() {f.lblFaultedMx_high, f.BtnMxFaultReset}, "", 0)
                 ' One running bit updates two labels.
-                mxRunning.setUpdate(AddressOf mxRunning.updateBooleanLabel, New Object() {f.lblRunningMx_accel, f.lblStoppedMx_running}, "", 0)
-                mxatSpd.setUpdate(AddressOf mxatSpd.updateBooleanLabel, New Object() {f.lblRunningMx_atSpd}, "", 0)
+                mxRunning.setUpdate(AddressOf updateVisible, New Object() {f.lblRunningMx_accel, f.lblStoppedMx_running}, "", 0)
+                mxatSpd.setUpdate(AddressOf updateVisible, New Object() {f.lblRunningMx_atSpd}, "", 0)
 
                 ' The at-speed label reads "Running" on this firmware and "Synced" on
                 ' 810027/810029, so the caption must be set per branch.
                 f.lblRunningMx_atSpd.Text = "Running"
 
-                ' The local source register drives the start button and the remote one the stop
-                ' button.
-                mxSrcLocal.setUpdate(AddressOf mxSrcLocal.updateMxLocal, New Object() {f.btnMxStart}, "", 0)
-                mxSrcRemote.setUpdate(AddressOf mxSrcRemote.updateMxRemote, New Object() {f.btnMxStop}, "", 0)
+                ' The start button goes with the local source register and the stop button with the
+                ' remote one. Both are shown while either register is 2.
+                mxSrcLocal.setUpdate(AddressOf updateMXControlSource, New Object() {f.btnMxStart}, "", 0)
+                mxSrcRemote.setUpdate(AddressOf updateMXControlSource, New Object() {f.btnMxStop}, "", 0)
 
                 relays.AddTag(mxDI1Setting.tag)
                 relays.AddTag(mxDI2Setting.tag)
@@ -309,9 +309,9 @@ Partial Module Module_UI
         f.Label88.Visible = False
 
 
-        mxV1.setUpdate(AddressOf mxV1.updateVoltage, New Object() {f.LblMxV1}, "V", 0)
-        mxV2.setUpdate(AddressOf mxV2.updateVoltage, New Object() {f.LblMxV2}, "V", 0)
-        mxV3.setUpdate(AddressOf mxV3.updateVoltage, New Object() {f.LblMxV3}, "V", 0)
+        mxV1.setUpdate(AddressOf updateText, New Object() {f.LblMxV1}, "V", 0)
+        mxV2.setUpdate(AddressOf updateText, New Object() {f.LblMxV2}, "V", 0)
+        mxV3.setUpdate(AddressOf updateText, New Object() {f.LblMxV3}, "V", 0)
 
         ' An inch bit at bit 4 shifts alarm, fault and lockout up by one compared with 810023, to
         ' bits 5, 6 and 7.
@@ -346,30 +346,30 @@ Partial Module Module_UI
         mxStatRdy.onColor = Color.LimeGreen
         mxStatAlarm.onColor = Color.Yellow
         mxStatLockout.onColor = Color.Red
-        mxStatRdy.setUpdate(AddressOf mxStatRdy.updateBooleanLabel, New Object() {f.lblReadyMx}, "", 0)
-        mxStatAlarm.setUpdate(AddressOf mxStatAlarm.updateBooleanLabel, New Object() {f.lblAlarmMx}, "", 0)
-        mxStatLockout.setUpdate(AddressOf mxStatLockout.updateBooleanLabel, New Object() {f.lblLockoutMx}, "", 0)
+        mxStatRdy.setUpdate(AddressOf updateBackColor, New Object() {f.lblReadyMx}, "", 0)
+        mxStatAlarm.setUpdate(AddressOf updateBackColor, New Object() {f.lblAlarmMx}, "", 0)
+        mxStatLockout.setUpdate(AddressOf updateBackColor, New Object() {f.lblLockoutMx}, "", 0)
 
         mxRelay1.onColor = Color.Green
         mxRelay1.offColor = Color.DarkGray
-        mxRelay1.setUpdate(AddressOf mxRelay1.updateBooleanLabel, New Object() {f.lblRelay1}, "", 0)
+        mxRelay1.setUpdate(AddressOf updateBackColor, New Object() {f.lblRelay1}, "", 0)
         mxRelay2.onColor = Color.Green
         mxRelay2.offColor = Color.DarkGray
-        mxRelay2.setUpdate(AddressOf mxRelay2.updateBooleanLabel, New Object() {f.lblRelay2}, "", 0)
+        mxRelay2.setUpdate(AddressOf updateBackColor, New Object() {f.lblRelay2}, "", 0)
         mxRelay3.onColor = Color.Green
         mxRelay3.offColor = Color.DarkGray
-        mxRelay3.setUpdate(AddressOf mxRelay3.updateBooleanLabel, New Object() {f.lblRelay3}, "", 0)
+        mxRelay3.setUpdate(AddressOf updateBackColor, New Object() {f.lblRelay3}, "", 0)
 
-        mxStatFault.setUpdate(AddressOf mxStatFault.updateBooleanLabel, New Object() {f.lblFaultedMx_high, f.BtnMxFaultReset}, "", 0)
+        mxStatFault.setUpdate(AddressOf updateVisible, New Object() {f.lblFaultedMx_high, f.BtnMxFaultReset}, "", 0)
 
-        mxRunning.setUpdate(AddressOf mxRunning.updateBooleanLabel, New Object() {f.lblRunningMx_accel, f.lblStoppedMx_running}, "", 0)
-        mxatInch.setUpdate(AddressOf mxatInch.updateBooleanLabel, New Object() {f.lblRunningMx_inch}, "", 0)
-        mxatSpd.setUpdate(AddressOf mxatSpd.updateBooleanLabel, New Object() {f.lblRunningMx_atSpd}, "", 0)
+        mxRunning.setUpdate(AddressOf updateVisible, New Object() {f.lblRunningMx_accel, f.lblStoppedMx_running}, "", 0)
+        mxatInch.setUpdate(AddressOf updateVisible, New Object() {f.lblRunningMx_inch}, "", 0)
+        mxatSpd.setUpdate(AddressOf updateVisible, New Object() {f.lblRunningMx_atSpd}, "", 0)
 
         f.lblRunningMx_atSpd.Text = "Synced"
 
-        mxSrcLocal.setUpdate(AddressOf mxSrcLocal.updateMxLocal, New Object() {f.btnMxStart}, "", 0)
-        mxSrcRemote.setUpdate(AddressOf mxSrcRemote.updateMxRemote, New Object() {f.btnMxStop}, "", 0)
+        mxSrcLocal.setUpdate(AddressOf updateMXControlSource, New Object() {f.btnMxStart}, "", 0)
+        mxSrcRemote.setUpdate(AddressOf updateMXControlSource, New Object() {f.btnMxStop}, "", 0)
 
         ' The DI statuses go in the same group as their settings on this layout. In createMxUI
         ' they go in the read group.

@@ -315,46 +315,46 @@ Partial Module Module_xml
             End If
             Select Case faultType
                 Case FormInterface.faultLogType.standard
-                    t1.setUpdate(AddressOf updateFaultList, New Object() {faultItem.SubItems(1), faultItem.SubItems(2)})
-                    t2.setUpdate(AddressOf updateFaultItem, New Object() {faultItem.SubItems(3)})
-                    t3.setUpdate(AddressOf updateFaultItem, New Object() {faultItem.SubItems(4)})
-                    t4.setUpdate(AddressOf updateFaultItem, New Object() {faultItem.SubItems(5)})
-                    t5.setUpdate(AddressOf updateFaultItem, New Object() {faultItem.SubItems(6)})
-                    t6.setUpdate(AddressOf updateFaultItem, New Object() {faultItem.SubItems(7)})
-                    t7.setUpdate(AddressOf updateFaultItem, New Object() {faultItem.SubItems(8)})
-                    t8.setUpdate(AddressOf updateFaultItem, New Object() {faultItem.SubItems(9)})
-                    t9.setUpdate(AddressOf updateFaultItem, New Object() {faultItem.SubItems(10)})
-                    t10.setUpdate(AddressOf updateFaultItem, New Object() {faultItem.SubItems(11)})
-                    t11.setUpdate(AddressOf updateFaultItem, New Object() {faultItem.SubItems(12)})
-                    t12.setUpdate(AddressOf updateFaultItem, New Object() {faultItem.SubItems(12)})
-                    t13.setUpdate(AddressOf updateFaultItem, New Object() {faultItem.SubItems(13)})
-                    t14.setUpdate(AddressOf updateFaultItem, New Object() {faultItem.SubItems(14)})
+                    t1.setUpdate(AddressOf tagFaultCodeChanged, New Object() {faultItem.SubItems(1), faultItem.SubItems(2)})
+                    t2.setUpdate(AddressOf TagSystemStateChanged, New Object() {faultItem.SubItems(3)})
+                    t3.setUpdate(AddressOf TagCurrentChanged, New Object() {faultItem.SubItems(4)})
+                    t4.setUpdate(AddressOf TagCurrentChanged, New Object() {faultItem.SubItems(5)})
+                    t5.setUpdate(AddressOf TagCurrentChanged, New Object() {faultItem.SubItems(6)})
+                    t6.setUpdate(AddressOf TagVoltageChanged, New Object() {faultItem.SubItems(7)})
+                    t7.setUpdate(AddressOf TagVoltageChanged, New Object() {faultItem.SubItems(8)})
+                    t8.setUpdate(AddressOf TagVoltageChanged, New Object() {faultItem.SubItems(9)})
+                    t9.setUpdate(AddressOf TagkWChanged, New Object() {faultItem.SubItems(10)})
+                    t10.setUpdate(AddressOf TagPeriodChanged, New Object() {faultItem.SubItems(11)})
+                    t11.setUpdate(AddressOf TagHoursChanged, New Object() {faultItem.SubItems(12)})
+                    t12.setUpdate(AddressOf TagMinuteSecondsChanged, New Object() {faultItem.SubItems(12)})
+                    t13.setUpdate(AddressOf TagClassChanged, New Object() {faultItem.SubItems(13)})
+                    t14.setUpdate(AddressOf TagClassChanged, New Object() {faultItem.SubItems(14)})
 
                 Case FormInterface.faultLogType.groundFault
-                    t1.setUpdate(AddressOf updateFaultListGF, New Object() {faultItem.SubItems(1), faultItem.SubItems(2)})
-                    t2.setUpdate(AddressOf updateFaultItem, New Object() {faultItem.SubItems(3)})
-                    t3.setUpdate(AddressOf updateFaultItem, New Object() {faultItem.SubItems(4)})
-                    t4.setUpdate(AddressOf updateFaultItem, New Object() {faultItem.SubItems(5)})
-                    t5.setUpdate(AddressOf updateFaultItem, New Object() {faultItem.SubItems(6)})
-                    t6.setUpdate(AddressOf updateFaultItem, New Object() {faultItem.SubItems(7)})
-                    t7.setUpdate(AddressOf updateFaultItem, New Object() {faultItem.SubItems(8)})
-                    t8.setUpdate(AddressOf updateFaultItem, New Object() {faultItem.SubItems(9)})
-                    t9.setUpdate(AddressOf updateFaultItem, New Object() {faultItem.SubItems(10)})
-                    t10.setUpdate(AddressOf updateFaultItem, New Object() {faultItem.SubItems(11)})
-                    t11.setUpdate(AddressOf updateFaultItems, New Object() {faultItem.SubItems(12)})
-                    t12.setUpdate(AddressOf updateFaultItems, New Object() {faultItem.SubItems(13)})
-                    t13.setUpdate(AddressOf updateFaultItems, New Object() {faultItem.SubItems(14)})
+                    t1.setUpdate(AddressOf tagFaultCodeChanged, New Object() {faultItem.SubItems(1), faultItem.SubItems(2)})
+                    t2.setUpdate(AddressOf TagSystemStateChanged, New Object() {faultItem.SubItems(3)})
+                    t3.setUpdate(AddressOf TagCurrentChanged, New Object() {faultItem.SubItems(4)})
+                    t4.setUpdate(AddressOf TagCurrentChanged, New Object() {faultItem.SubItems(5)})
+                    t5.setUpdate(AddressOf TagCurrentChanged, New Object() {faultItem.SubItems(6)})
+                    t6.setUpdate(AddressOf TagVoltageChanged, New Object() {faultItem.SubItems(7)})
+                    t7.setUpdate(AddressOf TagVoltageChanged, New Object() {faultItem.SubItems(8)})
+                    t8.setUpdate(AddressOf TagVoltageChanged, New Object() {faultItem.SubItems(9)})
+                    t9.setUpdate(AddressOf TagkWChanged, New Object() {faultItem.SubItems(10)})
+                    t10.setUpdate(AddressOf TagPeriodChanged, New Object() {faultItem.SubItems(11)})
+                    t11.setUpdate(AddressOf tagGroundFaultChanged, New Object() {faultItem.SubItems(12)})
+                    t12.setUpdate(AddressOf TagClassChanged, New Object() {faultItem.SubItems(13)})
+                    t13.setUpdate(AddressOf TagClassChanged, New Object() {faultItem.SubItems(14)})
                 Case FormInterface.faultLogType.SEP
-                    t1.setUpdate(AddressOf updateFaultListM0, New Object() {faultItem.SubItems(1), faultItem.SubItems(2)})
-                    t2.setUpdate(AddressOf updateFaultItem, New Object() {faultItem.SubItems(3)})
-                    t3.setUpdate(AddressOf updateFaultItem, New Object() {faultItem.SubItems(4)})
-                    t4.setUpdate(AddressOf updateFaultItem, New Object() {faultItem.SubItems(5)})
-                    t5.setUpdate(AddressOf updateFaultItem, New Object() {faultItem.SubItems(6)})
-                    t6.setUpdate(AddressOf updateFaultItem, New Object() {faultItem.SubItems(7)})
-                    t7.setUpdate(AddressOf updateFaultItem, New Object() {faultItem.SubItems(8)})
-                    t8.setUpdate(AddressOf updateFaultItem, New Object() {faultItem.SubItems(9)})
-                    t9.setUpdate(AddressOf updateFaultItem, New Object() {faultItem.SubItems(10)})
-                    t10.setUpdate(AddressOf updateFaultItem, New Object() {faultItem.SubItems(10)})
+                    t1.setUpdate(AddressOf tagFaultCodeChanged, New Object() {faultItem.SubItems(1), faultItem.SubItems(2)})
+                    t2.setUpdate(AddressOf TagSystemStateChanged, New Object() {faultItem.SubItems(3)})
+                    t3.setUpdate(AddressOf TagCurrentChanged, New Object() {faultItem.SubItems(4)})
+                    t4.setUpdate(AddressOf TagVoltageChanged, New Object() {faultItem.SubItems(5)})
+                    t5.setUpdate(AddressOf TagVoltageChanged, New Object() {faultItem.SubItems(6)})
+                    t6.setUpdate(AddressOf TagVoltageChanged, New Object() {faultItem.SubItems(7)})
+                    t7.setUpdate(AddressOf TagPeriodChanged, New Object() {faultItem.SubItems(8)})
+                    t8.setUpdate(AddressOf TagSlipChanged, New Object() {faultItem.SubItems(9)})
+                    t9.setUpdate(AddressOf TagHoursChanged, New Object() {faultItem.SubItems(10)})
+                    t10.setUpdate(AddressOf TagMinuteSecondsChanged, New Object() {faultItem.SubItems(10)})
             End Select
 
             f._tagViewFaults.Items.Add(faultItem)
@@ -377,19 +377,19 @@ Partial Module Module_xml
             m1.DataType = Tag.ATOMIC.tpushort
             m1.Length = 1
             Dim t1 As New bcTagHolder(m1)
-            t1.setUpdate(AddressOf updateEvents, New Object() {faultItem.SubItems(1), faultItem.SubItems(2)})
+            t1.setUpdate(AddressOf TagCodeChanged, New Object() {faultItem.SubItems(1), faultItem.SubItems(2)})
 
             Dim m2 As New Tag(Trim(node("modbus2").InnerText))
             m2.DataType = Tag.ATOMIC.tpushort
             m2.Length = 1
             Dim t2 As New bcTagHolder(m2)
-            t2.setUpdate(AddressOf updateEvents2, New Object() {faultItem.SubItems(3)})
+            t2.setUpdate(AddressOf TagSystemStateChanged, New Object() {faultItem.SubItems(3)})
 
             Dim m3 As New Tag(Trim(node("modbus3").InnerText))
             m3.DataType = Tag.ATOMIC.tpuint
             m3.Length = 1
             Dim t3 As New bcTagHolder(m3)
-            t3.setUpdate(AddressOf updateEvents3, New Object() {faultItem.SubItems(4)})
+            t3.setUpdate(AddressOf TagTimeChanged, New Object() {faultItem.SubItems(4)})
 
             ' Events are placed by their 1-based position y. Events 1–50 put m1/m2 in groups 0/1
             ' and later events use 2/3. m3 goes to group 4, 5, 6 or 7 for each block of 25. Event

@@ -139,7 +139,7 @@ Partial Module Module_xml
 
 
         ' The item is passed as the update argument, so tag updates are applied to this entry.
-        th.setUpdate(AddressOf updateTagHolder, New Object() {newItem}, "", 0)
+        th.setUpdate(AddressOf tagChanged, New Object() {newItem}, "", 0)
         'allTags is a dictionary for all items on all pages keyed to their addresses.
         'Multiple bits from the same address get added as different keys, eg 700, 700-1, etc.
         If Not allTags.ContainsKey(reqStr) Then
@@ -222,7 +222,7 @@ Partial Module Module_xml
         End If
         newItem.Tag = th.tag
 
-        th.setUpdate(AddressOf updateTagHolder, New Object() {newItem}, "", 0)
+        th.setUpdate(AddressOf tagMeterChanged, New Object() {newItem}, "", 0)
 
         ' Unlike parameters, a meter on an address that is already registered is not added to
         ' allTags. It still gets its tag and read group.

@@ -91,7 +91,7 @@ Partial Module Module_xml
                 v1.Tag = tmpTag
                 Dim th As New bcTagHolder(tmpTag)
                 ' Each poll result for this tag refreshes the list row it is attached to.
-                th.setUpdate(AddressOf updateViewItem, {v1}, "", 0)
+                th.setUpdate(AddressOf tagChanged, {v1}, "", 0)
                 ' When a register address repeats, the first item keeps the allTags entry. Later
                 ' items are still polled but are not found by address.
                 If Not allTags.ContainsKey(pLItem.ChildNodes(7).InnerText) Then allTags.Add(pLItem.ChildNodes(7).InnerText, v1)
@@ -163,7 +163,7 @@ Partial Module Module_xml
                 getReadGroup(readGroup).AddTag(tmpTag)
                 v1.Tag = tmpTag
                 Dim th As New bcTagHolder(tmpTag)
-                th.setUpdate(AddressOf updateViewItem, {v1}, "", 0)
+                th.setUpdate(AddressOf tagMeterChanged, {v1}, "", 0)
                 If Not allTags.ContainsKey(pLItem.ChildNodes(7).InnerText) Then allTags.Add(pLItem.ChildNodes(7).InnerText, v1)
                 p += 1
 
@@ -225,91 +225,91 @@ Partial Module Module_xml
             faultReadGroups(1).AddTag(tagF2)
 
             Dim t1 As New bcTagHolder(tagF2)
-            t1.setUpdate(AddressOf updateFaults, {fault1.SubItems(2)}, "", 0)
+            t1.setUpdate(AddressOf TagSystemStateChanged, {fault1.SubItems(2)}, "", 0)
 
             tagF3.DataType = Tag.ATOMIC.X1
             tagF3.Length = 1
             faultReadGroups(2).AddTag(tagF3)
 
             Dim t2 As New bcTagHolder(tagF3)
-            t2.setUpdate(AddressOf updateFaults, {fault1.SubItems(3)}, "", 0)
+            t2.setUpdate(AddressOf TagCurrentChanged, {fault1.SubItems(3)}, "", 0)
 
             tagF4.DataType = Tag.ATOMIC.X1
             tagF4.Length = 1
             faultReadGroups(3).AddTag(tagF4)
 
             Dim t3 As New bcTagHolder(tagF4)
-            t3.setUpdate(AddressOf updateFaults, {fault1.SubItems(4)}, "", 0)
+            t3.setUpdate(AddressOf TagCurrentChanged, {fault1.SubItems(4)}, "", 0)
 
             tagF5.DataType = Tag.ATOMIC.X1
             tagF5.Length = 1
             faultReadGroups(4).AddTag(tagF5)
 
             Dim t4 As New bcTagHolder(tagF5)
-            t4.setUpdate(AddressOf updateFaults, {fault1.SubItems(5)}, "", 0)
+            t4.setUpdate(AddressOf TagCurrentChanged, {fault1.SubItems(5)}, "", 0)
 
             tagF6.DataType = Tag.ATOMIC.X1
             tagF6.Length = 1
             faultReadGroups(5).AddTag(tagF6)
 
             Dim t5 As New bcTagHolder(tagF6)
-            t5.setUpdate(AddressOf updateFaults, {fault1.SubItems(6)}, "", 0)
+            t5.setUpdate(AddressOf TagVoltageChanged, {fault1.SubItems(6)}, "", 0)
 
             tagF7.DataType = Tag.ATOMIC.X1
             tagF7.Length = 1
             faultReadGroups(6).AddTag(tagF7)
 
             Dim t6 As New bcTagHolder(tagF7)
-            t6.setUpdate(AddressOf updateFaults, {fault1.SubItems(7)}, "", 0)
+            t6.setUpdate(AddressOf TagVoltageChanged, {fault1.SubItems(7)}, "", 0)
 
             tagF8.DataType = Tag.ATOMIC.X1
             tagF8.Length = 1
             faultReadGroups(7).AddTag(tagF8)
 
             Dim t7 As New bcTagHolder(tagF8)
-            t7.setUpdate(AddressOf updateFaults, {fault1.SubItems(8)}, "", 0)
+            t7.setUpdate(AddressOf TagVoltageChanged, {fault1.SubItems(8)}, "", 0)
 
             tagF9.DataType = Tag.ATOMIC.X1
             tagF9.Length = 1
             faultReadGroups(8).AddTag(tagF9)
 
             Dim t8 As New bcTagHolder(tagF9)
-            t8.setUpdate(AddressOf updateFaults, {fault1.SubItems(9)}, "", 0)
+            t8.setUpdate(AddressOf TagkWChanged, {fault1.SubItems(9)}, "", 0)
 
             tagF10.DataType = Tag.ATOMIC.X1
             tagF10.Length = 1
             faultReadGroups(9).AddTag(tagF10)
 
             Dim t9 As New bcTagHolder(tagF10)
-            t9.setUpdate(AddressOf updateFaults, {fault1.SubItems(10)}, "", 0)
+            t9.setUpdate(AddressOf TagPeriodChanged, {fault1.SubItems(10)}, "", 0)
 
             tagF11.DataType = Tag.ATOMIC.X1
             tagF11.Length = 1
             faultReadGroups(10).AddTag(tagF11)
 
             Dim t10 As New bcTagHolder(tagF11)
-            t10.setUpdate(AddressOf updateFaults, {fault1.SubItems(11)}, "", 0)
+            t10.setUpdate(AddressOf TagHoursChanged, {fault1.SubItems(11)}, "", 0)
 
             tagF12.DataType = Tag.ATOMIC.X1
             tagF12.Length = 1
             faultReadGroups(11).AddTag(tagF12)
 
             Dim t11 As New bcTagHolder(tagF12)
-            t11.setUpdate(AddressOf updateFaults, {fault1.SubItems(11)}, "", 0)
+            t11.setUpdate(AddressOf TagMinuteSecondsChanged, {fault1.SubItems(11)}, "", 0)
 
             tagF13.DataType = Tag.ATOMIC.X1
             tagF13.Length = 1
             faultReadGroups(12).AddTag(tagF13)
 
             Dim t12 As New bcTagHolder(tagF13)
-            t12.setUpdate(AddressOf updateFaults, {fault1.SubItems(12)}, "", 0)
+            t12.setUpdate(AddressOf TagClassChanged, {fault1.SubItems(12)}, "", 0)
 
             tagF14.DataType = Tag.ATOMIC.X1
             tagF14.Length = 1
             faultReadGroups(13).AddTag(tagF14)
 
             Dim t13 As New bcTagHolder(tagF14)
-            t13.setUpdate(AddressOf updateFaults, {fault1.SubItems(13)}, "", 0)
+            t13.setUpdate(AddressOf TagClassChanged, {fault1.SubItems(13)}, "", 0)
 
 
             f._tagViewFaults.Items.Add(fault1)
@@ -332,8 +332,8 @@ Partial Module Module_xml
             eventReadGroups(0).AddTag(tagE1)
 
             Dim t1 As New bcTagHolder(tagE1)
-            ' updateEvents writes two columns from one bit.
-            t1.setUpdate(AddressOf updateEvents, {event1.SubItems(1), event1.SubItems(2)}, "", 0)
+            ' TagCodeChanged writes two columns from one bit.
+            t1.setUpdate(AddressOf TagCodeChanged, {event1.SubItems(1), event1.SubItems(2)}, "", 0)
 
 
             Dim tagE2 As New Tag(Trim(tmpEvt("modbus2").InnerText))
@@ -342,14 +342,14 @@ Partial Module Module_xml
             eventReadGroups(1).AddTag(tagE2)
 
             Dim t2 As New bcTagHolder(tagE2)
-            t2.setUpdate(AddressOf updateEvents2, {event1.SubItems(3)}, "", 0)
+            t2.setUpdate(AddressOf TagSystemStateChanged, {event1.SubItems(3)}, "", 0)
 
             Dim tagE3 As New Tag(Trim(tmpEvt("modbus3").InnerText))
             tagE3.DataType = CType(6, Tag.ATOMIC)
             tagE3.Length = 1
             eventReadGroups(2).AddTag(tagE3)
             Dim t3 As New bcTagHolder(tagE3)
-            t3.setUpdate(AddressOf updateEvents3, {event1.SubItems(4)}, "", 0)
+            t3.setUpdate(AddressOf TagTimeChanged, {event1.SubItems(4)}, "", 0)
 
             f._tagViewEvents.Items.Add(event1)
         Next

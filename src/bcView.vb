@@ -4,6 +4,12 @@
 Public Class bcView
     Inherits System.Windows.Forms.ListView
 
+    ''' <summary>
+    ''' List types for FormInterface.getListView, equal to bcViewItem.itemType Parameter and Meter.
+    ''' </summary>
+    Public Const PARAM As Integer = 0
+    Public Const MET As Integer = 1
+
     Public pageName As String = ""
     ''' <summary>
     ''' 99 is the comparer's code for sorting by the item order field.
@@ -47,10 +53,8 @@ Public Class bcView
             e.Graphics.DrawRectangle(Pens.DarkGray, New Rectangle(e.Bounds.X, e.Bounds.Y, e.Bounds.Width - 1, e.Bounds.Height - 1))
             Dim f As New Font("Arial", 9, FontStyle.Bold)
             f = e.Font
-            Using f
-                ' The leading space keeps the text off the left border.
-                e.Graphics.DrawString(" " & e.Header.Text, f, Brushes.Black, e.Bounds, sf)
-            End Using
+            ' The leading space keeps the text off the left border.
+            e.Graphics.DrawString(" " & e.Header.Text, f, Brushes.Black, e.Bounds, sf)
         End Using
     End Sub
 
