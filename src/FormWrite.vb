@@ -8,7 +8,7 @@ Public Class FormWrite
 
     Dim par As Tag
     Dim lock As String = ""
-    Dim scale As Double = 1
+    Dim valueScale As Double = 1
     Dim min As String = ""
     Dim max As String = ""
     Dim interfaceForm As FormInterface = Nothing
@@ -25,7 +25,7 @@ Public Class FormWrite
         par = Parameter.Tag
         lock = Parameter.lock
         ' getValue scales only by a scale above 0, so anything else shows and writes unscaled.
-        If IsNumeric(Parameter.scale) AndAlso Parameter.scale > 0 Then scale = Parameter.scale
+        If IsNumeric(Parameter.scale) AndAlso Parameter.scale > 0 Then valueScale = Parameter.scale
         min = Parameter.min
         max = Parameter.max
 
@@ -65,14 +65,14 @@ Public Class FormWrite
         par = tag
         Me.min = min
         Me.max = max
-        If scale > 0 Then Me.scale = scale
+        If scale > 0 Then valueScale = scale
 
         Me.Text = title
         _description.Text = title
         _register.Text = "Register: " & tag.Name
         ' Shown with as many decimals as the scale has zeros, like the list values: 60 at 100 is
         ' 60.00.
-        TextBox_value.Text = FormatNumber(value, CStr(Me.scale).Length - 1, TriState.True, TriState.False, TriState.False)
+        TextBox_value.Text = FormatNumber(value, CStr(valueScale).Length - 1, TriState.True, TriState.False, TriState.False)
         _current.Text = "Current: " & TextBox_value.Text
         _range.Text = "Range: " & min & " – " & max
     End Sub
@@ -122,7 +122,7 @@ Public Class FormWrite
             If ComboBox_value.Visible Then
                 newValue = ComboBox_value.SelectedIndex
             Else
-                newValue = CInt(Math.Round(Double.Parse(TextBox_value.Text) * scale))
+                newValue = CInt(Math.Round(Double.Parse(TextBox_value.Text) * valueScale))
             End If
             ' A "register.bit" tag reads and writes a Boolean, and the library sets that bit of
             ' the register; no word tag is at hand for writeBit here.

@@ -345,7 +345,8 @@ Namespace Global.System.Windows.Forms.DataVisualization.Charting
             If Interval > 0 Then z.Scale.MajorStep = Interval Else z.Scale.MajorStepAuto = True
             z.Scale.MagAuto = False
             z.Scale.Mag = 0
-            z.Scale.FontSpec.Size = 8
+            z.Scale.Format = "G"
+            z.Scale.FontSpec.Size = 10
             z.Scale.IsVisible = LabelStyle.Enabled AndAlso CustomLabels.Count = 0
             z.MajorGrid.IsVisible = MajorGrid.Enabled
             z.MajorGrid.Color = MajorGrid.LineColor

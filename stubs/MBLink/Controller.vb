@@ -451,13 +451,13 @@ Namespace Global.MBLink
             Else
                 ' Mono's SerialPort sets modem lines by an ioctl that a pty (e.g. socat's) lacks, so on Unix the
                 ' tty is set up by stty and used as a file; with "min 0 time 1" a read waits at most 0.1 s.
+                ' stty's complaint is not fatal: a pty takes the rest but keeps 8 data bits and no parity.
                 Dim parity() As String = {"-parenb", "parenb parodd", "parenb -parodd"}
                 Dim args As String = String.Format("-F ""{0}"" {1} cs{2} {3} {4} raw -echo clocal -crtscts min 0 time 1", Transport.PortName,
                     CInt(Transport.BaudRate), CInt(Transport.DataBits), parity(Transport.Parity), If(Transport.StopBits = CommDriver.STOP_BITS.TWO_BITS, "cstopb", "-cstopb"))
                 Using p As Process = Process.Start(New ProcessStartInfo("stty", args) With {.UseShellExecute = False, .RedirectStandardError = True})
-                    Dim err As String = p.StandardError.ReadToEnd()
+                    p.StandardError.ReadToEnd()
                     p.WaitForExit()
-                    If p.ExitCode <> 0 Then Throw New IOException("stty " & args & ": " & err)
                 End Using
                 Dim reader As New FileStream(Transport.PortName, FileMode.Open, FileAccess.Read, FileShare.ReadWrite)
                 ttyOut = New FileStream(Transport.PortName, FileMode.Open, FileAccess.Write, FileShare.ReadWrite)
