@@ -63,7 +63,7 @@ Public Class bcView
         'draw the background
         If e.SubItem.BackColor = Color.Yellow Then
             e.Graphics.FillRectangle(Brushes.Yellow, e.Bounds)
-            e.SubItem.ForeColor = Color.Black
+            If e.SubItem.ForeColor <> Color.Black Then e.SubItem.ForeColor = Color.Black
 
         ElseIf e.SubItem.BackColor = Color.Red Then
             e.Graphics.FillRectangle(Brushes.Red, e.Bounds)
@@ -72,15 +72,15 @@ Public Class bcView
             If e.Item.Selected Then
                 If Me.Focused Then
                     e.Graphics.FillRectangle(SystemBrushes.Highlight, e.Bounds)
-                    e.SubItem.ForeColor = SystemColors.HighlightText
+                    If e.SubItem.ForeColor <> SystemColors.HighlightText Then e.SubItem.ForeColor = SystemColors.HighlightText
                 Else
                     ' When the list has no focus, selected rows are shown in light grey.
                     e.Graphics.FillRectangle(Brushes.LightGray, e.Bounds)
-                    e.SubItem.ForeColor = Color.Black
+                    If e.SubItem.ForeColor <> Color.Black Then e.SubItem.ForeColor = Color.Black
                 End If
             Else
                 e.Graphics.FillRectangle(New SolidBrush(e.SubItem.BackColor), e.Bounds)
-                e.SubItem.ForeColor = Color.Black
+                If e.SubItem.ForeColor <> Color.Black Then e.SubItem.ForeColor = Color.Black
             End If
         End If
 

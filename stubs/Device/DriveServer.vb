@@ -17,7 +17,8 @@ Namespace Global.StandIn
         ' so only an address past the end of a table is refused (exception 2).
         Private ReadOnly tables(4)() As UShort
         Private listener As TcpListener
-        Private serial As SerialPort
+        Private serial As Stream
+        Private serialThread As Thread
         Private ReadOnly clients As New List(Of TcpClient)
         Private running As Boolean
 
@@ -164,46 +165,61 @@ Namespace Global.StandIn
         ''' a socat pty pair. It answers any unit address but 0.
         ''' </summary>
         Public Sub StartSerial(portName As String, Optional baudRate As Integer = 19200)
-            serial = New SerialPort(portName, baudRate, Parity.None, 8, StopBits.One)
-            ' A pause this long inside a frame ends it (RTU frames are sent without gaps).
-            serial.ReadTimeout = 50
-            serial.Open()
+            If Environment.OSVersion.Platform = PlatformID.Unix Then
+                ' Mono's SerialPort sets the DTR line on open, which a pty refuses, so the tty is set
+                ' up by stty and used as a file. "min 0 time 1" ends a read after 0.1 s without data.
+                Dim setup As New ProcessStartInfo("stty", "-F """ & portName & """ " & baudRate & " raw -echo min 0 time 1")
+                setup.UseShellExecute = False
+                Process.Start(setup).WaitForExit()
+                serial = New FileStream(portName, FileMode.Open, FileAccess.ReadWrite, FileShare.ReadWrite, 1)
+            Else
+                Dim port As New SerialPort(portName, baudRate, Parity.None, 8, StopBits.One)
+                port.ReadTimeout = 100
+                port.Open()
+                serial = port.BaseStream
+            End If
             running = True
-            Dim loopThread As New Thread(AddressOf SerialLoop)
-            loopThread.IsBackground = True
-            loopThread.Start()
+            serialThread = New Thread(AddressOf SerialLoop)
+            serialThread.IsBackground = True
+            serialThread.Start()
         End Sub
 
         Private Sub SerialLoop()
             Dim frame As New List(Of Byte)
+            Dim chunk(255) As Byte
             While running
                 Try
-                    frame.Add(CByte(serial.ReadByte()))
+                    frame.AddRange(chunk.Take(serial.Read(chunk, 0, chunk.Length)))
+                    ' Every whole request is taken off the front. Requests are 8 bytes, but FC15/16
+                    ' carry a byte count at offset 6. A bad CRC drops one byte, so that the next
+                    ' frame is found again.
+                    Do
+                        Dim size As Integer = 8
+                        If frame.Count > 1 AndAlso (frame(1) = 15 OrElse frame(1) = 16) Then
+                            size = If(frame.Count > 6, 9 + frame(6), 9)
+                        End If
+                        If frame.Count < size Then Exit Do
+                        If Crc(frame, size - 2) <> frame(size - 2) + frame(size - 1) * 256 Then
+                            frame.RemoveAt(0)
+                            Continue Do
+                        End If
+                        If frame(0) <> 0 Then
+                            Dim reply As New List(Of Byte) From {frame(0)}
+                            reply.AddRange(Answer(frame.GetRange(1, size - 3).ToArray()))
+                            Dim sum As Integer = Crc(reply, reply.Count)
+                            reply.Add(CByte(sum And 255))
+                            reply.Add(CByte(sum >> 8))
+                            serial.Write(reply.ToArray(), 0, reply.Count)
+                            serial.Flush()
+                        End If
+                        frame.RemoveRange(0, size)
+                    Loop
                 Catch ex As TimeoutException
-                    frame.Clear()
-                    Continue While
+                    ' Nothing came within the read timeout; running is looked at again.
                 Catch ex As Exception
+                    ' The port was closed.
                     Exit While
                 End Try
-                ' Requests are 8 bytes, but FC15/16 carry a byte count at offset 6.
-                Dim size As Integer = 8
-                If frame.Count > 1 AndAlso (frame(1) = 15 OrElse frame(1) = 16) Then
-                    size = If(frame.Count > 6, 9 + frame(6), 9)
-                End If
-                If frame.Count < size Then Continue While
-                If frame(0) <> 0 AndAlso Crc(frame, size - 2) = frame(size - 2) + frame(size - 1) * 256 Then
-                    Dim reply As New List(Of Byte) From {frame(0)}
-                    reply.AddRange(Answer(frame.GetRange(1, size - 3).ToArray()))
-                    Dim sum As Integer = Crc(reply, reply.Count)
-                    reply.Add(CByte(sum And 255))
-                    reply.Add(CByte(sum >> 8))
-                    Try
-                        serial.Write(reply.ToArray(), 0, reply.Count)
-                    Catch ex As Exception
-                        Exit While
-                    End Try
-                End If
-                frame.Clear()
             End While
         End Sub
 
@@ -287,7 +303,11 @@ Namespace Global.StandIn
                 Next
                 clients.Clear()
             End SyncLock
-            If serial IsNot Nothing Then serial.Close()
+            If serial IsNot Nothing Then
+                ' The loop ends within one read timeout; until then it could still take a byte.
+                serialThread.Join(1000)
+                serial.Close()
+            End If
         End Sub
 
         Public Sub Dispose() Implements IDisposable.Dispose

@@ -1,5 +1,6 @@
-' Command line of the stand-in drive (see DriveServer.vb):
-'   mono Device.exe REGISTERFILE TCPPORT [SERIALPORT]
+' Starts the stand-in for a drive (DriveServer.vb) from the command line:
+'   mono stubs/Device/bin/Debug/net48/Device.exe stubs/Device/mv.txt 5020 [SERIALPORT]
+' The register files beside this one hold one device type each (mv, mx2, mx3, sg, sync).
 Imports System.Threading
 
 Namespace Global.StandIn
