@@ -847,7 +847,7 @@ Partial Class FormInterface
         'LblCurrentC
         '
         Me.LblCurrentC.BackColor = System.Drawing.Color.White
-        Me.LblCurrentC.Font = New System.Drawing.Font("Microsoft Sans Serif", 25.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.LblCurrentC.Font = New System.Drawing.Font("Microsoft Sans Serif", 20.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
         Me.LblCurrentC.Location = New System.Drawing.Point(2, 114)
         Me.LblCurrentC.Name = "LblCurrentC"
         Me.LblCurrentC.Size = New System.Drawing.Size(178, 35)
@@ -858,7 +858,7 @@ Partial Class FormInterface
         'LblCurrentB
         '
         Me.LblCurrentB.BackColor = System.Drawing.Color.White
-        Me.LblCurrentB.Font = New System.Drawing.Font("Microsoft Sans Serif", 25.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.LblCurrentB.Font = New System.Drawing.Font("Microsoft Sans Serif", 20.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
         Me.LblCurrentB.Location = New System.Drawing.Point(2, 79)
         Me.LblCurrentB.Name = "LblCurrentB"
         Me.LblCurrentB.Size = New System.Drawing.Size(178, 35)
@@ -869,7 +869,7 @@ Partial Class FormInterface
         'LblCurrentA
         '
         Me.LblCurrentA.BackColor = System.Drawing.Color.White
-        Me.LblCurrentA.Font = New System.Drawing.Font("Microsoft Sans Serif", 25.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.LblCurrentA.Font = New System.Drawing.Font("Microsoft Sans Serif", 20.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
         Me.LblCurrentA.Location = New System.Drawing.Point(2, 44)
         Me.LblCurrentA.Name = "LblCurrentA"
         Me.LblCurrentA.Size = New System.Drawing.Size(178, 35)

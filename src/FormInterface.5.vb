@@ -179,13 +179,13 @@ Partial Public Class FormInterface
 			Case 0
 				xmldir = xmldir & "\" & "RSiMV"
 			Case 1
-				xmldir = xmldir & "\" & "MX2"
+				xmldir = xmldir & "\" & "mx2"
 			Case 2
-				xmldir = xmldir & "\" & "MX3"
+				xmldir = xmldir & "\" & "mx3"
 			Case 3
-				xmldir = xmldir & "\" & "SG"
+				xmldir = xmldir & "\" & "sg"
 			Case 4
-				xmldir = xmldir & "\" & "Sync"
+				xmldir = xmldir & "\" & "sync"
 		End Select
 		' The folder is created first so that Process.Start has an existing path to open.
 		If Not Directory.Exists(xmldir) Then Directory.CreateDirectory(xmldir)

@@ -245,7 +245,7 @@ Public Class FormLaunch
                     readXML(getProfile, fileName, DeviceForm, True, badEPROMCheckSum)
                     profileVersionMatch = True
                 Else
-                    Dim myRegex As New System.Text.RegularExpressions.Regex("^.+\\" + versionStr + ".xml$")
+                    Dim myRegex As New System.Text.RegularExpressions.Regex("^.+[\\/]" + versionStr + ".xml$")
                     For Each sAlarmFile As String In My.Computer.FileSystem.GetFiles(sPath, FileIO.SearchOption.SearchAllSubDirectories)
                         Dim myMatch As System.Text.RegularExpressions.Match = myRegex.Match(sAlarmFile)
                         If myMatch.Success Then
@@ -258,7 +258,7 @@ Public Class FormLaunch
                     Next
 
                     If Not profileFound Then
-                        myRegex = New System.Text.RegularExpressions.Regex("^.+\\" + searchPattern + "\(" + versionStr + "\).xml$")
+                        myRegex = New System.Text.RegularExpressions.Regex("^.+[\\/]" + searchPattern + "\(" + versionStr + "\).xml$")
                         For Each sAlarmFile As String In My.Computer.FileSystem.GetFiles(sPath, FileIO.SearchOption.SearchAllSubDirectories)
                             Dim myMatch As System.Text.RegularExpressions.Match = myRegex.Match(sAlarmFile)
                             If myMatch.Success Then

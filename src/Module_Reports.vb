@@ -3,7 +3,7 @@ Imports System.IO
 Imports System.Xml
 Module Module_Reports
 
-    Function saveReport(deviceString As String, reportTitle As String, f As FormInterface) As String
+    Function saveReport(deviceString As String, reportTitle As String, f As FormInterface, Optional fullPath As String = "") As String
         ' There is one reports folder per device string. It is created so the dialog can open
         ' inside it.
         Dim dataFolderPath As String = AppDataFolder & "\reports\" & deviceString 'path to "reports" folder
@@ -18,7 +18,9 @@ Module Module_Reports
         dlg.FilterIndex = 1
         dlg.ShowHelp = True
         Try
-            If dlg.ShowDialog() = DialogResult.OK Then 'user hit save
+            If fullPath <> "" Then 'a given path skips the dialog
+                dataFolderPath = fullPath
+            ElseIf dlg.ShowDialog() = DialogResult.OK Then 'user hit save
                 dataFolderPath = dlg.FileName
             Else
                 Return ""
@@ -1019,6 +1021,7 @@ Module Module_Reports
         Dim dataNodes As XmlNodeList = xmlDoc.SelectNodes("//Data[DefaultValue!='']") 'get value cell nodes
         For Each dataNode As XmlNode In dataNodes
             Dim register As String = dataNode.Item("Register").InnerText 'which register?
+            If register.Contains(".") Then register = register.Split("."c)(0) & "." & (CInt(register.Split("."c)(1)) + 1) 'the file holds the displayed bit, one lower than the stored one
             ' Registers in the file that the current profile does not know are passed over without
             ' notice.
             If allTags.ContainsKey(register) Then 'does is exist in the profile?
@@ -1063,7 +1066,7 @@ Module Module_Reports
         Return outString
     End Function
     Private Function getFileName(path As String) As String
-        Dim slashNodes() As String = Split(path, "\")
+        Dim slashNodes() As String = path.Split("\"c, "/"c)
         Dim pieces() As String = Split(slashNodes(slashNodes.Length - 1), ".")
         Dim filename As String = ""
         For index As Integer = 0 To pieces.Count - 2 'not the extencsion
@@ -1075,7 +1078,7 @@ Module Module_Reports
         Return filename
     End Function
 
-    Public Sub exportReport(deviceString As String, reportTitle As String, includeMeters As Boolean)
+    Public Sub exportReport(deviceString As String, reportTitle As String, includeMeters As Boolean, Optional sourceFile As String = "")
         Dim folderpath As String = AppDataFolder & "\reports\" & deviceString
         If Not IO.Directory.Exists(folderpath) Then
             IO.Directory.CreateDirectory(folderpath)
@@ -1086,13 +1089,13 @@ Module Module_Reports
         dlg.FilterIndex = 0
         dlg.Multiselect = False
         Try
-            If dlg.ShowDialog() = DialogResult.OK Then
+            If sourceFile <> "" OrElse dlg.ShowDialog() = DialogResult.OK Then 'a given file skips the dialog
                 ' The CSV subfolder is created only after a source file is chosen.
                 folderpath += "\CSV"
                 If Not IO.Directory.Exists(folderpath) Then
                     IO.Directory.CreateDirectory(folderpath)
                 End If
-                exportReportCsv(dlg.FileName, folderpath, deviceString, reportTitle, includeMeters)
+                exportReportCsv(If(sourceFile = "", dlg.FileName, sourceFile), folderpath, deviceString, reportTitle, includeMeters)
             End If
         Catch ex As Exception
             MsgBox("Failed to export" & Environment.NewLine & Environment.NewLine & ex.Message, MsgBoxStyle.Exclamation, "Report Error")

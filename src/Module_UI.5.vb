@@ -87,55 +87,54 @@ Partial Module Module_UI
             tagAO7.setUpdate(Sub(t As bcTagHolder) DirectCast(t.UIObjects(0), Label).Text = Math.Round((t.tag.value * AO7Factor) + AO7Adder, 2), {f.LblAO7}, "", 0)
             tagAO8.setUpdate(Sub(t As bcTagHolder) DirectCast(t.UIObjects(0), Label).Text = Math.Round((t.tag.value * AO8Factor) + AO8Adder, 2), {f.LblAO8}, "", 0)
 
-            ' The indicator is green only when the value equals 1, and every other value shows
-            ' grey.
+            ' Each panel holds a green indicator laid over a grey one, and is shown while its bit
+            ' is on.
             tagDI1.setUpdate(Sub(t As bcTagHolder)
-                                 DirectCast(t.UIObjects(0), Panel).BackColor = If(t.tag.value = 1, Color.Green, Color.DimGray)
+                                 DirectCast(t.UIObjects(0), Panel).Visible = t.tag.value
                              End Sub, {f.PnlDI1}, "", 0)
             tagDI2.setUpdate(Sub(t As bcTagHolder)
-                                 DirectCast(t.UIObjects(0), Panel).BackColor = If(t.tag.value = 1, Color.Green, Color.DimGray)
+                                 DirectCast(t.UIObjects(0), Panel).Visible = t.tag.value
                              End Sub, {f.PnlDI2}, "", 0)
             tagDI3.setUpdate(Sub(t As bcTagHolder)
-                                 DirectCast(t.UIObjects(0), Panel).BackColor = If(t.tag.value = 1, Color.Green, Color.DimGray)
+                                 DirectCast(t.UIObjects(0), Panel).Visible = t.tag.value
                              End Sub, {f.PnlDI3}, "", 0)
             tagDI4.setUpdate(Sub(t As bcTagHolder)
-                                 DirectCast(t.UIObjects(0), Panel).BackColor = If(t.tag.value = 1, Color.Green, Color.DimGray)
+                                 DirectCast(t.UIObjects(0), Panel).Visible = t.tag.value
                              End Sub, {f.PnlDI4}, "", 0)
             tagDI5.setUpdate(Sub(t As bcTagHolder)
-                                 DirectCast(t.UIObjects(0), Panel).BackColor = If(t.tag.value = 1, Color.Green, Color.DimGray)
+                                 DirectCast(t.UIObjects(0), Panel).Visible = t.tag.value
                              End Sub, {f.PnlDI5}, "", 0)
             tagDI6.setUpdate(Sub(t As bcTagHolder)
-                                 DirectCast(t.UIObjects(0), Panel).BackColor = If(t.tag.value = 1, Color.Green, Color.DimGray)
+                                 DirectCast(t.UIObjects(0), Panel).Visible = t.tag.value
                              End Sub, {f.PnlDI6}, "", 0)
             tagDI7.setUpdate(Sub(t As bcTagHolder)
-                                 DirectCast(t.UIObjects(0), Panel).BackColor = If(t.tag.value = 1, Color.Green, Color.DimGray)
+                                 DirectCast(t.UIObjects(0), Panel).Visible = t.tag.value
                              End Sub, {f.PnlDI7}, "", 0)
             tagDI8.setUpdate(Sub(t As bcTagHolder)
-                                 DirectCast(t.UIObjects(0), Panel).BackColor = If(t.tag.value = 1, Color.Green, Color.DimGray)
+                                 DirectCast(t.UIObjects(0), Panel).Visible = t.tag.value
                              End Sub, {f.PnlDI8}, "", 0)
             tagDO1.setUpdate(Sub(t As bcTagHolder)
-                                 DirectCast(t.UIObjects(0), Panel).BackColor = If(t.tag.value = 1, Color.Green, Color.DimGray)
+                                 DirectCast(t.UIObjects(0), Panel).Visible = t.tag.value
                              End Sub, {f.PnlDO1}, "", 0)
             tagDO2.setUpdate(Sub(t As bcTagHolder)
-                                 DirectCast(t.UIObjects(0), Panel).BackColor = If(t.tag.value = 1, Color.Green, Color.DimGray)
+                                 DirectCast(t.UIObjects(0), Panel).Visible = t.tag.value
                              End Sub, {f.PnlDO2}, "", 0)
             tagDO3.setUpdate(Sub(t As bcTagHolder)
-                                 DirectCast(t.UIObjects(0), Panel).BackColor = If(t.tag.value = 1, Color.Green, Color.DimGray)
+                                 DirectCast(t.UIObjects(0), Panel).Visible = t.tag.value
                              End Sub, {f.PnlDO3}, "", 0)
             tagDO4.setUpdate(Sub(t As bcTagHolder)
-                                 DirectCast(t.UIObjects(0), Panel).BackColor = If(t.tag.value = 1, Color.Green, Color.DimGray)
+                                 DirectCast(t.UIObjects(0), Panel).Visible = t.tag.value
                              End Sub, {f.PnlDO4}, "", 0)
             tagDO5.setUpdate(Sub(t As bcTagHolder)
-                                 DirectCast(t.UIObjects(0), Panel).BackColor = If(t.tag.value = 1, Color.Green, Color.DimGray)
+                                 DirectCast(t.UIObjects(0), Panel).Visible = t.tag.value
                              End Sub, {f.PnlDO5}, "", 0)
             tagDO6.setUpdate(Sub(t As bcTagHolder)
-                                 DirectCast(t.UIObjects(0), Panel).BackColor = If(t.tag.value = 1, Color.Green, Color.DimGray)
+                                 DirectCast(t.UIObjects(0), Panel).Visible = t.tag.value
                              End Sub, {f.PnlDO6}, "", 0)
 
             'Setting visibility on tab
             f.PnlDI1.Visible = False
-            ' The update callbacks only change BackColor and never Visible, so polling does not
-            ' undo the hiding done here.
+            ' The panels start hidden until the first poll shows the inputs that are on.
             f.PnlDI2.Visible = False
             f.PnlDI3.Visible = False
             f.PnlDI4.Visible = False
@@ -169,58 +168,58 @@ Partial Module Module_UI
             tagAO4.setUpdate(Sub(t As bcTagHolder) DirectCast(t.UIObjects(0), Label).Text = Math.Round(t.tag.value, 0), {f.lblAO4U}, "", 0)
 
             tagDI1.setUpdate(Sub(t As bcTagHolder)
-                                 DirectCast(t.UIObjects(0), Panel).BackColor = If(t.tag.value = 1, Color.Green, Color.DimGray)
+                                 DirectCast(t.UIObjects(0), Panel).Visible = t.tag.value
                              End Sub, {f.pnlDI1U}, "", 0)
             tagDI2.setUpdate(Sub(t As bcTagHolder)
-                                 DirectCast(t.UIObjects(0), Panel).BackColor = If(t.tag.value = 1, Color.Green, Color.DimGray)
+                                 DirectCast(t.UIObjects(0), Panel).Visible = t.tag.value
                              End Sub, {f.pnlDI2U}, "", 0)
             tagDI3.setUpdate(Sub(t As bcTagHolder)
-                                 DirectCast(t.UIObjects(0), Panel).BackColor = If(t.tag.value = 1, Color.Green, Color.DimGray)
+                                 DirectCast(t.UIObjects(0), Panel).Visible = t.tag.value
                              End Sub, {f.pnlDI3U}, "", 0)
             tagDI4.setUpdate(Sub(t As bcTagHolder)
-                                 DirectCast(t.UIObjects(0), Panel).BackColor = If(t.tag.value = 1, Color.Green, Color.DimGray)
+                                 DirectCast(t.UIObjects(0), Panel).Visible = t.tag.value
                              End Sub, {f.pnlDI4U}, "", 0)
             tagDI5.setUpdate(Sub(t As bcTagHolder)
-                                 DirectCast(t.UIObjects(0), Panel).BackColor = If(t.tag.value = 1, Color.Green, Color.DimGray)
+                                 DirectCast(t.UIObjects(0), Panel).Visible = t.tag.value
                              End Sub, {f.pnlDI5U}, "", 0)
             tagDI6.setUpdate(Sub(t As bcTagHolder)
-                                 DirectCast(t.UIObjects(0), Panel).BackColor = If(t.tag.value = 1, Color.Green, Color.DimGray)
+                                 DirectCast(t.UIObjects(0), Panel).Visible = t.tag.value
                              End Sub, {f.pnlDI6U}, "", 0)
             tagDI7.setUpdate(Sub(t As bcTagHolder)
-                                 DirectCast(t.UIObjects(0), Panel).BackColor = If(t.tag.value = 1, Color.Green, Color.DimGray)
+                                 DirectCast(t.UIObjects(0), Panel).Visible = t.tag.value
                              End Sub, {f.pnlDI7U}, "", 0)
             tagDI8.setUpdate(Sub(t As bcTagHolder)
-                                 DirectCast(t.UIObjects(0), Panel).BackColor = If(t.tag.value = 1, Color.Green, Color.DimGray)
+                                 DirectCast(t.UIObjects(0), Panel).Visible = t.tag.value
                              End Sub, {f.pnlDI8U}, "", 0)
             tagDI9.setUpdate(Sub(t As bcTagHolder)
-                                 DirectCast(t.UIObjects(0), Panel).BackColor = If(t.tag.value = 1, Color.Green, Color.DimGray)
+                                 DirectCast(t.UIObjects(0), Panel).Visible = t.tag.value
                              End Sub, {f.pnlDI9U}, "", 0)
             tagDI10.setUpdate(Sub(t As bcTagHolder)
-                                  DirectCast(t.UIObjects(0), Panel).BackColor = If(t.tag.value = 1, Color.Green, Color.DimGray)
+                                  DirectCast(t.UIObjects(0), Panel).Visible = t.tag.value
                               End Sub, {f.pnlDI10U}, "", 0)
             tagDI11.setUpdate(Sub(t As bcTagHolder)
-                                  DirectCast(t.UIObjects(0), Panel).BackColor = If(t.tag.value = 1, Color.Green, Color.DimGray)
+                                  DirectCast(t.UIObjects(0), Panel).Visible = t.tag.value
                               End Sub, {f.pnlDI11U}, "", 0)
             tagDI12.setUpdate(Sub(t As bcTagHolder)
-                                  DirectCast(t.UIObjects(0), Panel).BackColor = If(t.tag.value = 1, Color.Green, Color.DimGray)
+                                  DirectCast(t.UIObjects(0), Panel).Visible = t.tag.value
                               End Sub, {f.pnlDI12U}, "", 0)
             tagDO1.setUpdate(Sub(t As bcTagHolder)
-                                 DirectCast(t.UIObjects(0), Panel).BackColor = If(t.tag.value = 1, Color.Green, Color.DimGray)
+                                 DirectCast(t.UIObjects(0), Panel).Visible = t.tag.value
                              End Sub, {f.pnlDO1U}, "", 0)
             tagDO2.setUpdate(Sub(t As bcTagHolder)
-                                 DirectCast(t.UIObjects(0), Panel).BackColor = If(t.tag.value = 1, Color.Green, Color.DimGray)
+                                 DirectCast(t.UIObjects(0), Panel).Visible = t.tag.value
                              End Sub, {f.pnlDO2U}, "", 0)
             tagDO3.setUpdate(Sub(t As bcTagHolder)
-                                 DirectCast(t.UIObjects(0), Panel).BackColor = If(t.tag.value = 1, Color.Green, Color.DimGray)
+                                 DirectCast(t.UIObjects(0), Panel).Visible = t.tag.value
                              End Sub, {f.pnlDO3U}, "", 0)
             tagDO4.setUpdate(Sub(t As bcTagHolder)
-                                 DirectCast(t.UIObjects(0), Panel).BackColor = If(t.tag.value = 1, Color.Green, Color.DimGray)
+                                 DirectCast(t.UIObjects(0), Panel).Visible = t.tag.value
                              End Sub, {f.pnlDO4U}, "", 0)
             tagDO5.setUpdate(Sub(t As bcTagHolder)
-                                 DirectCast(t.UIObjects(0), Panel).BackColor = If(t.tag.value = 1, Color.Green, Color.DimGray)
+                                 DirectCast(t.UIObjects(0), Panel).Visible = t.tag.value
                              End Sub, {f.pnlDO5U}, "", 0)
             tagDO6.setUpdate(Sub(t As bcTagHolder)
-                                 DirectCast(t.UIObjects(0), Panel).BackColor = If(t.tag.value = 1, Color.Green, Color.DimGray)
+                                 DirectCast(t.UIObjects(0), Panel).Visible = t.tag.value
                              End Sub, {f.pnlDO6U}, "", 0)
 
             'Setting visibility on tab

@@ -492,7 +492,7 @@ Partial Module Module_xml
             ' The version comes from the description file's name. In the legacy layout it is the
             ' text inside the first parentheses, so "Drive(4.2).xml" gives "4.2". Otherwise it is
             ' everything before the first dot, so "4.xml" gives "4" and "1.2.xml" gives "1".
-            Dim version As String = xmlPath.Split("\")(xmlPath.Split("\").Count() - 1)
+            Dim version As String = xmlPath.Split("\"c, "/"c)(xmlPath.Split("\"c, "/"c).Count() - 1)
             If legacyUsed Then
                 Return version.Split("(")(1).Split(")")(0)
             Else

@@ -8,9 +8,10 @@ Partial Module Module_xml
 
     ''' <summary>
     ''' Exports the chart to XML. When values are included, it also writes a CSV beside it.
-    ''' meters(0) is the reference series that sets the time range of the export.
+    ''' meters(0) is the reference series that sets the time range of the export. A given fileName
+    ''' is written without asking (likewise in loadPlotFromFile).
     ''' </summary>
-    Sub savePlot(ByVal trendForm As FormTrend, includeValues As Boolean, minX As Integer, maxX As Integer)
+    Sub savePlot(ByVal trendForm As FormTrend, includeValues As Boolean, minX As Integer, maxX As Integer, Optional fileName As String = "")
 
         If trendForm.meters.Count = 0 Then
             MsgBox("Nothing to save. Add a meter to the display to save display settings.", MsgBoxStyle.Exclamation + MsgBoxStyle.OkOnly, "No Meters")
@@ -28,8 +29,9 @@ Partial Module Module_xml
         Dim save As New SaveFileDialog()
         save.InitialDirectory = defaultFolder
         save.Filter = "XML | *.xml"
+        save.FileName = fileName
 
-        If save.ShowDialog() = DialogResult.OK Then
+        If fileName <> "" OrElse save.ShowDialog() = DialogResult.OK Then
             Try
 
                 Dim master As DataVisualization.Charting.Series = trendForm.meters(0).displaySeries
@@ -241,7 +243,7 @@ Partial Module Module_xml
         End If
     End Sub
 
-    Sub loadPlotFromFile(ByVal window As FormTrend)
+    Sub loadPlotFromFile(ByVal window As FormTrend, Optional fileName As String = "")
         Dim defaultFolder As String = AppDataFolder & "\graphs\" & getDeviceString()
         If Not Directory.Exists(defaultFolder) Then
             defaultFolder = AppDataFolder & "\graphs\" & getDeviceFullString(-1)
@@ -253,7 +255,8 @@ Partial Module Module_xml
         Dim open As New OpenFileDialog()
         open.InitialDirectory = defaultFolder
         open.Filter = "XML | *.xml"
-        If System.Windows.Forms.DialogResult.OK = open.ShowDialog() Then
+        open.FileName = fileName
+        If fileName <> "" OrElse System.Windows.Forms.DialogResult.OK = open.ShowDialog() Then
 
             If window.stopped = False Then
                 window.stopGraph()

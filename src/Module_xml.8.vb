@@ -443,9 +443,9 @@ Partial Module Module_xml
             ' by the pattern keep that order numeric.
             Array.Sort(fileEntries)
             Array.Reverse(fileEntries)
-            ' The backslash ties the pattern to the file name itself, since GetFiles returns full
-            ' paths.
-            Dim reg As New Text.RegularExpressions.Regex("^.+\\\d{6}-\d{2}-\d{2}\.xml$")
+            ' The separator (\ or /) ties the pattern to the file name itself, since GetFiles
+            ' returns full paths.
+            Dim reg As New Text.RegularExpressions.Regex("^.+[\\/]\d{6}-\d{2}-\d{2}\.xml$")
             For Each fileName In fileEntries
                 If reg.IsMatch(fileName) Then
                     Dim profileXml As New Xml.XmlDocument
