@@ -299,6 +299,11 @@ Partial Public Class FormInterface
         TbLockouts.Show()
         TbWarnings.Show()
         TbLimits.Show()
+        ' Mono's TabControl hides only the page it leaves, so the pages shown above would cover
+        ' the page the user picks; only the selected page stays shown.
+        For Each page As TabPage In tcGraphics.TabPages
+            If page IsNot tcGraphics.SelectedTab Then page.Hide()
+        Next
     End Sub
 
     Public Sub displayConnected()

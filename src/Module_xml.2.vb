@@ -138,7 +138,7 @@ Partial Module Module_xml
         nProfiles = xml.SelectNodes("//" & profile & "/mettab")
         i = 0
         z = 0
-        While i < f.tcMeters.TabPages.Count - 1
+        While i <= f.tcMeters.TabPages.Count - 1
             If nProfiles.Count > i + z Then
                 Dim xLevel As XmlNode = nProfiles(i + z)
                 ln = 0

@@ -177,6 +177,9 @@ Partial Module Module_xml
         End While
 
         '' Now for faults
+        ' The standard columns without Code: updateFaults shows the code beside the fault name.
+        f.setupFaultView()
+        f._tagViewFaults.Columns.RemoveAt(2)
 
         For Each tmpFault As Xml.XmlNode In faults
             ' The first column holds the fault key. The 13 sub-items added here are the columns
