@@ -139,17 +139,4 @@ Public Class LaunchTests
         Assert.True(f.parView1.Items.Count > 0)
         Assert.Equal("Disconnected", f.lblConnection.Text)
     End Sub
-
-    ''' <summary>
-    ''' The launcher's Connect as a user clicks it (a new launcher when none is given); the main
-    ''' window after its first scan. SG Drive builds no panel, so its cover panel stays up.
-    ''' </summary>
-    Private Function ClickConnect(Optional launcher As FormLaunch = Nothing) As FormInterface
-        If launcher Is Nothing Then launcher = New FormLaunch() : launcher.Show()
-        launcher.btnConnect.PerformClick()
-        Dim f As FormInterface = Application.OpenForms.OfType(Of FormInterface)().LastOrDefault()
-        Assert.NotNull(f)
-        Assert.True(WaitFor(Function() Not f.loading), "first scan")
-        Return f
-    End Function
 End Class

@@ -8,20 +8,8 @@ Imports Xunit
 
 ''' <summary>The MV and MX panels against the stand-in drive, as the launcher builds them.</summary>
 Public Class PanelTests
-    Implements IDisposable
-
-    ''' <summary>
-    ''' The panel holders are module fields that one run of the program binds to its one window;
-    ''' each test starts with them new, as a run does, and leaves them so.
-    ''' </summary>
     Public Sub New()
         NewAppData()
-        Dispose()
-    End Sub
-
-    Public Sub Dispose() Implements IDisposable.Dispose
-        GetType(Module_UI).TypeInitializer.Invoke(Nothing, Nothing)
-        mxCmdUnfreeze = Nothing
     End Sub
 
     ''' <summary>Brings the page forward (a control on a hidden page never counts as visible) and waits.</summary>

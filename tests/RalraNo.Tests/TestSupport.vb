@@ -32,6 +32,10 @@ Friend Module TestSupport
         formatTags.Clear()
         writeQueue.Clear()
         delayedQueue.Clear()
+        ' The panel holders are module fields that one run binds to its one window: new ones, as
+        ' at the start of a run.
+        GetType(Module_UI).TypeInitializer.Invoke(Nothing, Nothing)
+        mxCmdUnfreeze = Nothing
         Return dir
     End Function
 
@@ -70,12 +74,19 @@ Friend Module TestSupport
     ''' </summary>
     Friend Function Launch(device As Integer, port As Integer, Optional view As Integer = 0) As FormInterface
         StoreTcp(device, port, view)
-        Dim launcher As New FormLaunch()
-        launcher.Show()
+        Return ClickConnect()
+    End Function
+
+    ''' <summary>
+    ''' The launcher's Connect as a user clicks it (a new launcher when none is given); the main
+    ''' window after its first scan.
+    ''' </summary>
+    Friend Function ClickConnect(Optional launcher As FormLaunch = Nothing) As FormInterface
+        If launcher Is Nothing Then launcher = New FormLaunch() : launcher.Show()
         launcher.btnConnect.PerformClick()
         Dim f As FormInterface = Application.OpenForms.OfType(Of FormInterface)().LastOrDefault()
         Assert.NotNull(f)
-        Assert.True(WaitFor(Function() Not f.pnlHide.Visible), "first scan")
+        Assert.True(WaitFor(Function() Not f.loading), "first scan")
         Return f
     End Function
 
