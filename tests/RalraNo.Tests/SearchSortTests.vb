@@ -80,6 +80,21 @@ Public Class SearchSortTests
     End Sub
 
     <Fact>
+    Public Sub DataMenuOffersNoSortingInGraphicsView()
+        NewAppData()
+        Using drive = StartDrive("mv.txt")
+            Dim f As FormInterface = Launch(0, drive.Port, 1)
+            f.DataToolStripMenuItem.ShowDropDown()
+            Assert.False(f.SortToolStripMenuItem.Enabled)
+            f.DataToolStripMenuItem.HideDropDown()
+            setView(0, 0)
+            f.DataToolStripMenuItem.ShowDropDown()
+            Assert.True(f.SortToolStripMenuItem.Enabled)
+            f.DataToolStripMenuItem.HideDropDown()
+        End Using
+    End Sub
+
+    <Fact>
     Public Sub AboutShowsTheProgramVersion()
         NewAppData()
         Using drive = StartDrive("mv.txt")
