@@ -67,7 +67,12 @@ Public Class LaunchTests
         Using drive = StartDrive(registerFile)
             drive.SetValue(readAt, 4321)
             StoreTcp(dev, drive.Port)
+            ' The loading window shows while Connect reads the drive and the profile, then closes.
+            Dim loading As FormLoading = RalraNo.My.MyProject.Forms.FormLoading
+            Dim loadingShown As Boolean = False
+            AddHandler loading.Shown, Sub() loadingShown = True
             Dim f As FormInterface = ClickConnect()
+            Assert.True(loadingShown AndAlso loading.IsDisposed)
             Assert.Equal(version, getVersion())
             Assert.Equal(getDeviceFullString(dev) & " - " & version & "      127.0.0.1", f.Text)
             Assert.True(WaitFor(Function() f.lblConnection.Text = "Connected"))
