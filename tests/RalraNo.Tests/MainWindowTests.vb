@@ -1,5 +1,4 @@
 Imports System.IO
-Imports System.Reflection
 Imports System.Windows.Forms
 Imports RalraNo
 Imports StandIn
@@ -17,7 +16,7 @@ Public Class MainWindowTests
         Row(list, register).Focused = True
         Dim handler As String = If(key, "_tagView_KeyPress", "_tagView1_DoubleClick")
         Dim args As EventArgs = If(key, New KeyPressEventArgs(ChrW(Keys.Enter)), EventArgs.Empty)
-        GetType(FormInterface).GetMethod(handler, BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(f, {list, args})
+        TestSupport.Handler(f, handler, list, args)
         Return Application.OpenForms.OfType(Of T)().Last()
     End Function
 

@@ -18,12 +18,12 @@ Public Class SearchSortTests
             s.txtName.Text = "4042"
             Assert.Equal("Meters|Motor 40423 Current A|Motor 40424 Current B|Motor 40425 Current C|Motor 40426 Motor Temperature", Rows(s))
             s.ListView1.Items(3).Selected = True
-            TrendTests.Handler(s, "listView1_doubleClick", s.ListView1, EventArgs.Empty)
+            Handler(s, "listView1_doubleClick", s.ListView1, EventArgs.Empty)
             Assert.True(s.IsDisposed)
             Assert.Equal(1, f.tcLists.SelectedIndex)
             Assert.True(Row(f.getListView(1, 1), "40425").Selected)
 
-            TrendTests.Handler(f, "FormInterface_keyDown", f, New KeyEventArgs(Keys.Control Or Keys.F))
+            Handler(f, "FormInterface_keyDown", f, New KeyEventArgs(Keys.Control Or Keys.F))
             Application.OpenForms.OfType(Of FormSearch)().Single().Close()
         End Using
     End Sub
@@ -41,7 +41,7 @@ Public Class SearchSortTests
             s.txtName.Text = "motor;temp"
             Assert.Equal("Meters|Motor 40426 Motor Temperature", Rows(s))
             s.ListView1.Items(1).Selected = True
-            TrendTests.Handler(s, "listView1_doubleClick", s.ListView1, EventArgs.Empty)
+            Handler(s, "listView1_doubleClick", s.ListView1, EventArgs.Empty)
             Assert.False(s.IsDisposed)
             ' A register in no list is added with Add.
             s.txtName.Text = "40407"
@@ -66,9 +66,9 @@ Public Class SearchSortTests
             f.tcLists.SelectedIndex = 1
             Assert.Equal("AI1 Scaling|Controller IP Address", Column(f.getListView(2, 0), 1))
             Assert.Equal("Current A|Current B|Current C|DC Bus Voltage|Motor Power|Motor Temperature", Column(f.getListView(1, 1), 1))
-            TrendTests.Handler(f, "listView_columnClick", f.parView1, New ColumnClickEventArgs(1))
+            Handler(f, "listView_columnClick", f.parView1, New ColumnClickEventArgs(1))
             Assert.Equal("Motor FLA|Local Control Source|Auto Restart", Column(f.parView1, 1))
-            TrendTests.Handler(f, "listView_columnClick", f.parView1, New ColumnClickEventArgs(1))
+            Handler(f, "listView_columnClick", f.parView1, New ColumnClickEventArgs(1))
             Assert.Equal("Auto Restart|Local Control Source|Motor FLA", Column(f.parView1, 1))
 
             ' Register is column 4 of the parameters and column 3 of the meters.

@@ -100,6 +100,11 @@ Friend Module TestSupport
         If device IsNot Nothing Then device.Disconnect()
     End Sub
 
+    ''' <summary>Calls a private event handler of the program's form as its event raises it.</summary>
+    Friend Sub Handler(target As Object, name As String, sender As Object, e As EventArgs)
+        target.GetType().GetMethod(name, Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(target, {sender, e})
+    End Sub
+
     Friend Function Row(list As ListView, register As String) As ListViewItem
         For Each item As ListViewItem In list.Items
             If item.SubItems(item.SubItems.Count - 1).Text = register Then Return item

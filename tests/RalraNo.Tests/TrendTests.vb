@@ -280,10 +280,6 @@ Public Class TrendTests
     End Function
 
     ''' <summary>Calls a form's private event handler, as its event does.</summary>
-    Friend Shared Sub Handler(target As Object, name As String, sender As Object, e As EventArgs)
-        target.GetType().GetMethod(name, BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(target, {sender, e})
-    End Sub
-
     Friend Shared Sub CloseTrends()
         For Each w As Form In Application.OpenForms.OfType(Of FormTrend)().ToList()
             w.Close()
