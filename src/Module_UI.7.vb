@@ -337,6 +337,15 @@ Partial Module Module_UI
         End Try
     End Sub
 
+    ''' <summary>
+    ''' The running bit of an MX panel, for the run lock of the write dialogs. UIObjects(0) is the
+    ''' FormInterface.
+    ''' </summary>
+    Private Sub updateRunningMx(th As bcTagHolder, Optional e As EventArgs = Nothing)
+        Dim fi As FormInterface = th.UIObjects(0)
+        fi.runningFwd = th.tag.Value
+    End Sub
+
     Public Sub tagChanged(th As bcTagHolder, Optional e As EventArgs = Nothing)
         If programClosing Then Exit Sub
         Try

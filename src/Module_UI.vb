@@ -157,6 +157,7 @@ Partial Module Module_UI
                 read.AddTag(mxCmd.tag)
                 read.AddTag(mxCmdRun.tag)
                 read.AddTag(mxCmdFaultReset.tag)
+                read.AddTag(mxCmdLocalRemote.tag)
 
                 read.AddTag(mxRelays.tag)
                 read.AddTag(mxRelay1.tag)
@@ -202,6 +203,10 @@ Partial Module Module_UI
                 mxStatFault.setUpdate(AddressOf updateVisible, New Object() {f.lblFaultedMx_high, f.BtnMxFaultReset}, "", 0)
                 ' One running bit updates two labels.
                 mxRunning.setUpdate(AddressOf updateVisible, New Object() {f.lblRunningMx_accel, f.lblStoppedMx_running}, "", 0)
+                ' The write dialogs' run lock follows the same running bit.
+                Dim runLock As New bcTagHolder() With {.tag = mxRunning.tag}
+                runLock.setUpdate(AddressOf updateRunningMx, New Object() {f}, "", 0)
+                mxRunning.dependentTags.Add(runLock)
                 mxatSpd.setUpdate(AddressOf updateVisible, New Object() {f.lblRunningMx_atSpd}, "", 0)
 
                 ' The at-speed label reads "Running" on this firmware and "Synced" on
@@ -338,6 +343,7 @@ Partial Module Module_UI
         read.AddTag(mxCmd.tag)
         read.AddTag(mxCmdRun.tag)
         read.AddTag(mxCmdFaultReset.tag)
+        read.AddTag(mxCmdLocalRemote.tag)
 
         ' Here the source registers are polled in the main read group, not a separate one.
         read.AddTag(mxSrcLocal.tag)
@@ -363,6 +369,9 @@ Partial Module Module_UI
         mxStatFault.setUpdate(AddressOf updateVisible, New Object() {f.lblFaultedMx_high, f.BtnMxFaultReset}, "", 0)
 
         mxRunning.setUpdate(AddressOf updateVisible, New Object() {f.lblRunningMx_accel, f.lblStoppedMx_running}, "", 0)
+        Dim runLock As New bcTagHolder() With {.tag = mxRunning.tag}
+        runLock.setUpdate(AddressOf updateRunningMx, New Object() {f}, "", 0)
+        mxRunning.dependentTags.Add(runLock)
         mxatInch.setUpdate(AddressOf updateVisible, New Object() {f.lblRunningMx_inch}, "", 0)
         mxatSpd.setUpdate(AddressOf updateVisible, New Object() {f.lblRunningMx_atSpd}, "", 0)
 

@@ -164,6 +164,33 @@ Public Class PanelTests
         End Using
     End Sub
 
+    ''' <summary>With the remote bit (40020.4) set, Start needs the remote source (40111) at 2.</summary>
+    <Fact>
+    Public Sub MxStartFollowsTheRemoteSourceWhileTheRemoteBitIsSet()
+        Using drive = StartDrive("mx2.txt")
+            drive.SetValue("40020", 8)
+            drive.SetValue("40111", 0)
+            Dim f As FormInterface = Launch(1, drive.Port)
+            Assert.True(WaitFor(Function() mxControlSourcePc() = "Remote"), "remote source not the PC")
+            drive.SetValue("40111", 2)
+            Assert.True(WaitFor(Function() mxControlSourcePc() = "true"))
+            f.btnMxStart.PerformClick()
+            Assert.True(WaitFor(Function() drive.GetValue("40020") = 9), "start")
+        End Using
+    End Sub
+
+    ''' <summary>The running bit that the MX panel polls is the run lock that the write dialogs test.</summary>
+    <Fact>
+    Public Sub MxRunningBitLocksTheWriteDialogs()
+        Using drive = StartDrive("mx3.txt")
+            drive.SetValue("40021.2", 1)
+            Dim f As FormInterface = Launch(2, drive.Port)
+            Assert.True(WaitFor(Function() f.runningFwd), "running")
+            drive.SetValue("40021.2", 0)
+            Assert.True(WaitFor(Function() Not f.runningFwd), "stopped")
+        End Using
+    End Sub
+
     ''' <summary>Firmware 810027 has its voltages at 40030, an inch bit, and the source at 40148.</summary>
     <Fact>
     Public Sub MxSepPanelUsesItsOwnRegisters()
