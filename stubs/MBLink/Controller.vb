@@ -38,8 +38,6 @@ Namespace Global.MBLink
         ' FileStream sends its read buffer along when one stream both reads and writes a tty.
         Private tty, ttyOut As FileStream
         Private waitMs As Integer
-        ' Set after a failed exchange: what is left of a late answer is dropped before the next request.
-        Private stale As Boolean
         Private transaction As Integer
         ' Set when the link fails during a call, so that call sends nothing more; cleared at each call.
         Private linkCode As Integer
@@ -324,7 +322,6 @@ Namespace Global.MBLink
                 linkCode = code
             End Try
             If code <> 0 Then
-                stale = True
                 ' A TCP stream may now be out of step with its answers: start it afresh.
                 If client IsNot Nothing OrElse code = ERROR_CODES.NOT_CONNECTED Then Close()
                 Return Nothing
@@ -362,13 +359,13 @@ Namespace Global.MBLink
             Dim crc As Integer = Crc16(frame, frame.Length - 2)
             frame(frame.Length - 2) = crc And &HFF
             frame(frame.Length - 1) = crc >> 8
-            If stale AndAlso serial IsNot Nothing Then
+            ' What is waiting answers an earlier request (a late answer): it is dropped before this one.
+            If serial IsNot Nothing Then
                 serial.DiscardInBuffer()
-            ElseIf stale Then
+            Else
                 Do While tty.Read(New Byte(255) {}, 0, 256) > 0
                 Loop
             End If
-            stale = False
             If serial IsNot Nothing Then
                 serial.Write(frame, 0, frame.Length)
             Else
