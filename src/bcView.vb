@@ -37,6 +37,19 @@ Public Class bcView
         End If
     End Sub
 
+    ''' <summary>
+    ''' Mono stacks the header under the rows whenever it lays out a list that is hidden (filled or
+    ''' sorted on a hidden page) and puts it back on top only in a layout while shown, so a list
+    ''' lays itself out again when it is shown.
+    ''' </summary>
+    Protected Overrides Sub OnVisibleChanged(e As EventArgs)
+        MyBase.OnVisibleChanged(e)
+        If Visible Then
+            BeginUpdate()
+            EndUpdate()
+        End If
+    End Sub
+
     Private Sub bc_DrawColumnHeader(ByVal sender As Object, ByVal e As DrawListViewColumnHeaderEventArgs)
         Using sf As New StringFormat
 
