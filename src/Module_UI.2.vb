@@ -133,9 +133,7 @@ Partial Module Module_UI
 
             mxRunning.onColor = Color.LimeGreen
             mxRunning.setUpdate(AddressOf updateBackColor, New Object() {.lblRunningMxCa}, "", 0)
-            Dim runLock As New bcTagHolder() With {.tag = mxRunning.tag}
-            runLock.setUpdate(AddressOf updateRunningMx, New Object() {f}, "", 0)
-            mxRunning.dependentTags.Add(runLock)
+            lockWritesWhileMxRuns(f)
 
         End With
 

@@ -346,6 +346,16 @@ Partial Module Module_UI
         fi.runningFwd = th.tag.Value
     End Sub
 
+    ''' <summary>
+    ''' Lets the running bit that an MX panel polls (mxRunning) reach the run lock of the write
+    ''' dialogs: a holder on the same tag, updated with it, runs updateRunningMx.
+    ''' </summary>
+    Private Sub lockWritesWhileMxRuns(f As FormInterface)
+        Dim runLock As New bcTagHolder() With {.tag = mxRunning.tag}
+        runLock.setUpdate(AddressOf updateRunningMx, New Object() {f}, "", 0)
+        mxRunning.dependentTags.Add(runLock)
+    End Sub
+
     Public Sub tagChanged(th As bcTagHolder, Optional e As EventArgs = Nothing)
         If programClosing Then Exit Sub
         Try

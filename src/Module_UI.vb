@@ -203,10 +203,7 @@ Partial Module Module_UI
                 mxStatFault.setUpdate(AddressOf updateVisible, New Object() {f.lblFaultedMx_high, f.BtnMxFaultReset}, "", 0)
                 ' One running bit updates two labels.
                 mxRunning.setUpdate(AddressOf updateVisible, New Object() {f.lblRunningMx_accel, f.lblStoppedMx_running}, "", 0)
-                ' The write dialogs' run lock follows the same running bit.
-                Dim runLock As New bcTagHolder() With {.tag = mxRunning.tag}
-                runLock.setUpdate(AddressOf updateRunningMx, New Object() {f}, "", 0)
-                mxRunning.dependentTags.Add(runLock)
+                lockWritesWhileMxRuns(f)
                 mxatSpd.setUpdate(AddressOf updateVisible, New Object() {f.lblRunningMx_atSpd}, "", 0)
 
                 ' The at-speed label reads "Running" on this firmware and "Synced" on
@@ -369,9 +366,7 @@ Partial Module Module_UI
         mxStatFault.setUpdate(AddressOf updateVisible, New Object() {f.lblFaultedMx_high, f.BtnMxFaultReset}, "", 0)
 
         mxRunning.setUpdate(AddressOf updateVisible, New Object() {f.lblRunningMx_accel, f.lblStoppedMx_running}, "", 0)
-        Dim runLock As New bcTagHolder() With {.tag = mxRunning.tag}
-        runLock.setUpdate(AddressOf updateRunningMx, New Object() {f}, "", 0)
-        mxRunning.dependentTags.Add(runLock)
+        lockWritesWhileMxRuns(f)
         mxatInch.setUpdate(AddressOf updateVisible, New Object() {f.lblRunningMx_inch}, "", 0)
         mxatSpd.setUpdate(AddressOf updateVisible, New Object() {f.lblRunningMx_atSpd}, "", 0)
 
