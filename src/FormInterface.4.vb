@@ -408,6 +408,7 @@ Partial Public Class FormInterface
                 MsgBox("Unable to send command. Computer IP address must match drive " & Chr(34) & "Controller IP Address" & Chr(34) & " settings. (I/O 140-143)" & Environment.NewLine & Environment.NewLine & "Computer: " & vbTab & MyIP & Environment.NewLine & "Controller:" & vbTab & Octet1.tag.Value & "." & Octet2.tag.Value & "." & Octet3.tag.Value & "." & Octet4.tag.Value, MsgBoxStyle.Exclamation, "IP Mismatch")
             End If
         Catch x As Exception
+            MsgBox("Unable to send command." & Environment.NewLine & Environment.NewLine & x.Message, MsgBoxStyle.Exclamation, "Command Failed")
         End Try
     End Sub
 
@@ -424,6 +425,7 @@ Partial Public Class FormInterface
                 MsgBox("Unable to send command. Computer IP address must match drive " & Chr(34) & "Controller IP Address" & Chr(34) & " settings. (I/O 140-143)" & Environment.NewLine & Environment.NewLine & "Computer: " & vbTab & MyIP & Environment.NewLine & "Controller:" & vbTab & Octet1.tag.Value & "." & Octet2.tag.Value & "." & Octet3.tag.Value & "." & Octet4.tag.Value, MsgBoxStyle.Exclamation, "IP Mismatch")
             End If
         Catch x As Exception
+            MsgBox("Unable to send command." & Environment.NewLine & Environment.NewLine & x.Message, MsgBoxStyle.Exclamation, "Command Failed")
         End Try
     End Sub
 
@@ -442,7 +444,7 @@ Partial Public Class FormInterface
                 MsgBox("Unable to send command. Computer IP address must match drive " & Chr(34) & "Controller IP Address" & Chr(34) & " settings. (I/O 140-143)" & Environment.NewLine & Environment.NewLine & "Computer: " & vbTab & MyIP & Environment.NewLine & "Controller:" & vbTab & Octet1.tag.Value & "." & Octet2.tag.Value & "." & Octet3.tag.Value & "." & Octet4.tag.Value, MsgBoxStyle.Exclamation, "IP Mismatch")
             End If
         Catch ex As Exception
-
+            MsgBox("Unable to send stop command." & Environment.NewLine & Environment.NewLine & ex.Message, MsgBoxStyle.Exclamation, "Command Failed")
         End Try
     End Sub
 
@@ -453,6 +455,7 @@ Partial Public Class FormInterface
                 WriteRegister(cmd.tag, cmd.tag.Value + 4, False)
             End If
         Catch x As Exception
+            MsgBox("Unable to send fault reset." & Environment.NewLine & Environment.NewLine & x.Message, MsgBoxStyle.Exclamation, "Command Failed")
         End Try
     End Sub
     Public Sub displayStartStop(ByVal display As Integer, form As FormInterface)
