@@ -60,6 +60,12 @@ Partial Public Class FormInterface
     Private Sub MultipleDeviceToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MultipleDeviceToolStripMenuItem.Click
         ' This second device is fixed at COM3, 19200 baud, 8N1 Modbus, slave 1. It polls register
         ' 40101 every 250 ms and shows it in the first parameter tab.
+        If (readGroup2 IsNot Nothing) Then
+            readGroup2.Dispose()
+        End If
+        If (device2 IsNot Nothing) Then
+            device2.Disconnect()
+        End If
         Dim myTransport As New MBLink.CommDriver()
         device2 = New MBLink.Controller()
 
