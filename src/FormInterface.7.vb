@@ -9,6 +9,8 @@ Partial Public Class FormInterface
     ' device ID
     Public plotWindow As FormTrend
 
+    Private importThread As System.Threading.Thread
+
     Public Enum connectionState
         idle
         connected
@@ -284,6 +286,7 @@ Partial Public Class FormInterface
             xthread.IsBackground = True
 
             'load the report items from the xml file
+            importThread = xthread
             xthread.Start()
 
         End If
@@ -296,7 +299,7 @@ Partial Public Class FormInterface
 
         ' The flag is checked only once per pass, so after Stop the current import and sleep
         ' finish before the thread exits.
-        Do Until Not runImportLoop
+        Do Until Not runImportLoop OrElse Threading.Thread.CurrentThread IsNot importThread
 
             If a Then
                 performImport(report1)
