@@ -220,7 +220,7 @@ Public Class FormLaunch
             If result = 2 Or result = 9 Then
                 message = "Failed to identify connected device. Select a profile to continue."
                 title = "Unknown Device Version"
-                If (getDevice() = 1 Or getDevice() = 2) And getConnection(2) = 0 Then
+                If (getDevice() = 1 Or getDevice() = 2) And getConnection(getDevice()) = 0 Then
                     badEPROMCheckSum = True
                 End If
             End If
@@ -323,6 +323,7 @@ Public Class FormLaunch
                                     profileVersionMatch = True
                                 End If
                             Catch ex As Exception
+                                Throw
                             End Try
                         Else
                             ' Cancelling the dialog re-enables the launcher and returns without
