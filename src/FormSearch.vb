@@ -15,6 +15,8 @@ Public Class FormSearch
     Private Sub txtName_TextChanged(sender As TextBox, e As EventArgs) Handles txtName.TextChanged
         Dim TextChangedInside As Boolean = False
         ListView1.Items.Clear()
+        btnGo.Enabled = False
+        btnGo.Visible = False
         Dim t = sender.Text.ToLower
         If t = "" Then Return
         Me.AcceptButton = btnGo
@@ -230,7 +232,7 @@ Public Class FormSearch
                 ok = True
                 reg = ListView1.Items(1).SubItems(1).Text
             ElseIf ListView1.Items.Count = 0 Then
-                If IsNumeric(txtName.Text) And txtName.Text.Length > 3 Then
+                If IsNumeric(txtName.Text) And txtName.Text.Length >= 3 Then
                     ok = True
                     reg = txtName.Text
                 End If
