@@ -540,6 +540,14 @@ Public Class FormTrend
         Return False
     End Function
 
+    Private Function seriesNameTaken(n As String) As Boolean
+        If Not Chart1.Series.IndexOf(n) = -1 Then Return True
+        For Each m As TrendMeter In meters
+            If n.Equals(m.displaySeries.Name) Then Return True
+        Next
+        Return False
+    End Function
+
     ''' <summary>
     ''' Removes this form's tags from extraGroup, then pumps messages until workerStopped is set by
     ''' RunWorkerCompleted, which runs on this thread. workerStopped starts True, so a trend that
@@ -642,11 +650,11 @@ Public Class FormTrend
                 reg = parts(0) & "." & parts(1) - 1
             End If
 
-            ' Series names must be unique in Chart1.Series, so a clash gets the first free suffix:
-            ' a second Current becomes Current 2.
-            If Not Chart1.Series.IndexOf(name) = -1 Then
+            ' Series names must be unique among all meters, hidden ones included, so a clash gets
+            ' the first free suffix: a second Current becomes Current 2.
+            If seriesNameTaken(name) Then
                 Dim x As Integer = 2
-                Do Until Chart1.Series.IndexOf(name & " " & x) = -1
+                Do While seriesNameTaken(name & " " & x)
                     x += 1
                 Loop
                 name = name & " " & x
@@ -680,7 +688,10 @@ Public Class FormTrend
             End If
 
             Dim index As Integer = meters.Count
-            meters.Add(meter)
+            SyncLock meters.SyncRoot
+                If meters.Count > 0 Then meter.lastX = meters(0).lastX
+                meters.Add(meter)
+            End SyncLock
 
             If meters.Count = 1 Then
                 ListView1.Visible = True
@@ -1219,6 +1230,7 @@ Public Class FormTrend
                 tickTime_ms = tickTime_ms - (tickTime_ms Mod dataRate)
 
                 Dim isMissing As Boolean = False
+                SyncLock meters.SyncRoot
                 For Each meter As TrendMeter In meters
                     If meter.meter.Value Is Nothing Then
                         ' A tag with no value and ErrorCode 2 is switched to the catalogue tag of
@@ -1274,6 +1286,7 @@ Public Class FormTrend
                     ' so sample timing stays on the firstTick timeline.
                     captureTick = firstTick.AddMilliseconds(x)
                 Next
+                End SyncLock
 
                 ' And binds tighter than Or here. A report goes out every updateRate ms while
                 ' running, or at once when a meter is waiting to be removed.
@@ -1864,12 +1877,12 @@ Public Class FormTrend
                 Case Keys.D1 To Keys.D9
                     ' Keys.D1 is 49 and Keys.NumPad1 is 97, so key 1 selects index 0.
                     Dim key As Integer = e.KeyCode - 49
-                    If key < cboChart.Items.Count - 2 Then
+                    If key < cboChart.Items.Count - 1 Then
                         cboChart.SelectedIndex = key
                     End If
                 Case Keys.NumPad1 To Keys.NumPad9
                     Dim key As Integer = e.KeyCode - 97
-                    If key < cboChart.Items.Count - 2 Then
+                    If key < cboChart.Items.Count - 1 Then
                         cboChart.SelectedIndex = key
                     End If
                 Case Else
