@@ -20,6 +20,7 @@ Public Class FormWrite_AnalogScale
     Dim centerForm As Form
     Dim enterClicked As Boolean = False
     Dim opening As Boolean = True
+    Dim closeOnLoad As Boolean = False
 
     ''' <summary>
     ''' Both limits are inclusive in the TextChanged checks.
@@ -60,7 +61,7 @@ Public Class FormWrite_AnalogScale
             Else
                 Dim Scale As New FormWrite(Parameter, parent, mainForm)
                 Scale.Show()
-                Me.Close()
+                closeOnLoad = True
             End If
         Catch ex As Exception
 
@@ -144,7 +145,9 @@ Public Class FormWrite_AnalogScale
     End Sub
 
     Private Sub form_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
-
+        If closeOnLoad Then
+            Me.Close()
+        End If
     End Sub
 
     ''' <summary>
