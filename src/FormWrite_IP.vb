@@ -150,8 +150,7 @@ Public Class FormWrite_IP
             ' Every dot is removed, not only a trailing one. For example, "19." becomes "19" and
             ' moves focus on, and "1.5" becomes "15".
             value = value.Replace(".", "")
-            If IsNumeric(value) Then
-                temp = Integer.Parse(value)
+            If Integer.TryParse(value, temp) Then
                 If (temp >= 0 And temp <= 255) Then
                     valid1 = True
                     ' Writing the dot-free text raises TextChanged again. That second pass takes
@@ -161,8 +160,7 @@ Public Class FormWrite_IP
                     TextBox_2.SelectAll()
                 End If
             End If
-        Else
-            temp = Integer.Parse(value)
+        ElseIf Integer.TryParse(value, temp) Then
             If (temp >= 0 And temp <= 255) Then
                 valid1 = True
             End If
@@ -185,8 +183,7 @@ Public Class FormWrite_IP
         If Not IsNumeric(value) Then
         ElseIf value.Contains(".") Then
             value = value.Replace(".", "")
-            If IsNumeric(value) Then
-                temp = Integer.Parse(value)
+            If Integer.TryParse(value, temp) Then
                 If (temp >= 0 And temp <= 255) Then
                     valid2 = True
                     sender.Text = value
@@ -194,8 +191,7 @@ Public Class FormWrite_IP
                     TextBox_3.SelectAll()
                 End If
             End If
-        Else
-            temp = Integer.Parse(value)
+        ElseIf Integer.TryParse(value, temp) Then
             If (temp >= 0 And temp <= 255) Then
                 valid2 = True
             End If
@@ -220,8 +216,7 @@ Public Class FormWrite_IP
         If Not IsNumeric(value) Then
         ElseIf value.Contains(".") Then
             value = value.Replace(".", "")
-            If IsNumeric(value) Then
-                temp = Integer.Parse(value)
+            If Integer.TryParse(value, temp) Then
                 If (temp >= 0 And temp <= 255) Then
                     valid3 = True
                     sender.Text = value
@@ -229,8 +224,7 @@ Public Class FormWrite_IP
                     TextBox_4.SelectAll()
                 End If
             End If
-        Else
-            temp = Integer.Parse(value)
+        ElseIf Integer.TryParse(value, temp) Then
             If (temp >= 0 And temp <= 255) Then
                 valid3 = True
             End If
