@@ -116,7 +116,7 @@ Public Class FormWrite_MXDate
             newSecond = Integer.Parse(TextBox_Second.Text)
 
             ' Day validation accepts 29 for February in any year. For a non-leap year this
-            ' constructor throws, and the click ends with no write and no message.
+            ' constructor throws, and the click ends with no write and a message.
             Dim newDate As New DateTime(newYear, newMonth, newDay, newHour, newMinute, newSecond)
             Dim epoch As New DateTime(epochYear, 1, 1, 0, 0, 0)
 
@@ -126,6 +126,8 @@ Public Class FormWrite_MXDate
             newClockSeconds = newDate.Subtract(epoch).TotalSeconds
 
         Catch ex As Exception
+            MsgBox("The date entered is not valid.", MsgBoxStyle.Exclamation, "Invalid Date")
+            enterClicked = False
             Exit Sub
         End Try
 
@@ -285,7 +287,7 @@ Public Class FormWrite_MXDate
             'Not a valid integer number
         Else
             newValue = Integer.Parse(currentText)
-            If newValue >= 0 And newValue <= 12 Then
+            If newValue >= 1 And newValue <= 12 Then
                 validTime = True
             Else
                 'Invalid number for a month
@@ -461,5 +463,9 @@ Public Class FormWrite_MXDate
     Private Sub backGroundWorker_clock_Complete(ByVal sender As System.Object, ByVal e As System.ComponentModel.RunWorkerCompletedEventArgs) Handles BackgroundWorker_clock.RunWorkerCompleted
         'Do nothing
 
+    End Sub
+
+    Private Sub form_Closed(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosedEventArgs) Handles MyBase.FormClosed
+        open = False
     End Sub
 End Class
