@@ -505,6 +505,7 @@ Module Module_Reports
         ' The HTML is produced with an XML writer, so the page starts with an XML declaration and
         ' every element must be closed.
         Dim writer As New XmlTextWriter(documentFilePath, System.Text.Encoding.UTF8)
+        Try
         writer.WriteStartDocument(True)
         writer.Formatting = Formatting.Indented
         writer.Indentation = 2
@@ -525,7 +526,9 @@ Module Module_Reports
         writer.WriteEndElement() 'close body
         writer.WriteEndElement() 'close html
         writer.WriteEndDocument()
-        writer.Close()
+        Finally
+            writer.Close()
+        End Try
         'display the new page
         Try
             ' The page opens with the default handler for .html. The file stays on disk even if
@@ -537,6 +540,12 @@ Module Module_Reports
     End Sub
     Private Function htmlText(value As String) As String
         Return System.Net.WebUtility.HtmlEncode(value)
+    End Function
+    Private Function csvField(value As String) As String
+        If value.Contains(",") OrElse value.Contains("""") OrElse value.Contains(vbCr) OrElse value.Contains(vbLf) Then
+            Return """" & value.Replace("""", """""") & """"
+        End If
+        Return value
     End Function
     Private Sub writeWebStyle(w As XmlTextWriter)
         w.WriteStartElement("style")
@@ -993,12 +1002,12 @@ Module Module_Reports
         dlg.Multiselect = False
         Try
             If dlg.ShowDialog() = DialogResult.OK Then
-                ' Any exception from the import is caught here without a message. Registers
+                ' Any exception from the import is caught here and shown in a message. Registers
                 ' written before the failure keep their new values.
                 performImport(dlg.FileName)
             End If
         Catch ex As Exception
-
+            MsgBox("Failed to import" & Environment.NewLine & Environment.NewLine & ex.Message, MsgBoxStyle.Exclamation, "Import Error")
         End Try
     End Sub
 
@@ -1126,6 +1135,7 @@ Module Module_Reports
         ' name.
         Dim dataFilePath As String = destination & "\" & getFileName(sourceFile) & ".csv"
         Dim documentFile As New IO.StreamWriter(dataFilePath)
+        Try
         Dim line As String = ""
         ' Every row is padded to fourteen fields, the width of the fault header, so spreadsheet
         ' columns line up.
@@ -1134,12 +1144,12 @@ Module Module_Reports
         documentFile.WriteLine("Parameters, , , , , , , , , , , , , ")
         documentFile.WriteLine("PAGE,GROUP,NAME,VALUE,DEFAULT,REGISTER, , , , , , , , ")
         For Each dataParameter As XmlNode In dataParameters
-            line = dataParameter.Item("TabName").InnerText & ","
-            line += dataParameter.Item("Group").InnerText & ","
-            line += dataParameter.Item("Description").InnerText & ","
-            line += dataParameter.Item("CurrentValue").InnerText & ","
-            line += dataParameter.Item("DefaultValue").InnerText & ","
-            line += dataParameter.Item("Register").InnerText & ", , , , , , , , "
+            line = csvField(dataParameter.Item("TabName").InnerText) & ","
+            line += csvField(dataParameter.Item("Group").InnerText) & ","
+            line += csvField(dataParameter.Item("Description").InnerText) & ","
+            line += csvField(dataParameter.Item("CurrentValue").InnerText) & ","
+            line += csvField(dataParameter.Item("DefaultValue").InnerText) & ","
+            line += csvField(dataParameter.Item("Register").InnerText) & ", , , , , , , , "
             documentFile.WriteLine(line)
         Next
         If includeMeters Then
@@ -1153,9 +1163,9 @@ Module Module_Reports
                 Else
                     line = dataMeter.Item("TabName").InnerText & ","
                 End If
-                line += dataMeter.Item("Group").InnerText & ","
-                line += dataMeter.Item("Description").InnerText & ","
-                line += dataMeter.Item("CurrentValue").InnerText & ","
+                line += csvField(dataMeter.Item("Group").InnerText) & ","
+                line += csvField(dataMeter.Item("Description").InnerText) & ","
+                line += csvField(dataMeter.Item("CurrentValue").InnerText) & ","
                 line += " ,"
                 line += dataMeter.Item("Register").InnerText & ", , , , , , , , "
                 documentFile.WriteLine(line)
@@ -1193,7 +1203,9 @@ Module Module_Reports
                 documentFile.WriteLine(line)
             Next
         End If
-        documentFile.Close()
+        Finally
+            documentFile.Close()
+        End Try
         Try
             ' This opens the CSV folder rather than the file.
             Process.Start(destination)
