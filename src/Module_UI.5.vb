@@ -307,14 +307,14 @@ Partial Module Module_UI
                 Next
             Case Else
                 ' For counts other than 12, one row is added per cell number in the order getNext
-                ' yields, and each row holds that cell for blocks A, B and C. With an even count
-                ' the walk ends exactly on count, so count 6 gives rows 5, 3, 1, 2, 4, 6. A count
-                ' of zero or less adds no rows.
+                ' yields, and each row holds that cell for blocks A, B and C. Count 6 gives rows
+                ' 5, 3, 1, 2, 4, 6 and count 5 gives 5, 3, 1, 2, 4. A count of zero or less adds
+                ' no rows.
                 Dim current As Integer = 0
-                Do While current < count
+                For n = 1 To count
                     current = getNext(current, count)
                     layout.Items.Add(New ListViewItem(New String() {"A" & current, "B" & current, "C" & current}))
-                Loop
+                Next
                 ' The layout tab is removed for every count but 12, even though the rows above are
                 ' still added to its ListView.
                 f.TabControl3.TabPages.Remove(f.TabLayout)
