@@ -428,11 +428,11 @@ Partial Module Module_UI
                 changeText(lvi.ListView, lvi.SubItems(2), getValue(lvi, "", True))
                 min = lvi.min
                 max = lvi.max
-                ' An empty min or max means no bound on that side. Convert.ToInt32 rounds
-                ' fractional values, so with max "50" a value of 50.4 passes and 50.6 is flagged.
+                ' An empty min or max means no bound on that side. Fractional values are compared
+                ' as they are, so with max "50" a value of 50.4 is flagged.
                 ' Non-numeric text throws, which leaves the new text shown but the colour
                 ' unchanged.
-                If (Not min = "" AndAlso Convert.ToInt32(th.tag.Value) < Convert.ToInt32(min)) Or (Not max = "" AndAlso Convert.ToInt32(th.tag.Value) > Convert.ToInt32(max)) Then
+                If (Not min = "" AndAlso Convert.ToDouble(th.tag.Value) < Convert.ToDouble(min)) Or (Not max = "" AndAlso Convert.ToDouble(th.tag.Value) > Convert.ToDouble(max)) Then
                     changeBackColor(lvi, 2, Color.Yellow)
                 Else
                     changeBackColor(lvi, 2, Color.White)
