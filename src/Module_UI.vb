@@ -342,6 +342,10 @@ Partial Module Module_UI
         read.AddTag(mxCmdFaultReset.tag)
         read.AddTag(mxCmdLocalRemote.tag)
 
+        read.AddTag(mxRelay1.tag)
+        read.AddTag(mxRelay2.tag)
+        read.AddTag(mxRelay3.tag)
+
         ' Here the source registers are polled in the main read group, not a separate one.
         read.AddTag(mxSrcLocal.tag)
         read.AddTag(mxSrcRemote.tag)
