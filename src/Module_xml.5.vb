@@ -112,7 +112,7 @@ Partial Module Module_xml
                             result = some(0).Value * 65536 + some(1).Value
                         End If
                     Case "BCBIGNUMBER10000"
-                        If value = 0 Then result = "0"
+                        If value = 0 Then Return "0"
 
                         ' Keeps four significant digits and zeroes the rest, so the magnitude is
                         ' kept. Example: "1234567" becomes "1234000".
@@ -189,7 +189,7 @@ Partial Module Module_xml
                     Case "BCDATETIME"
                         Dim dateTimeFormat As String = getDateTimeFormat()
                         Dim value1 As ULong
-                        value1 = t.Value
+                        If isTest Then value1 = value Else value1 = t.Value
                         Dim date1 As DateTime = timeCodetoDateAndTime(value1, 1972)
 
                         result = date1.ToString(dateTimeFormat)
