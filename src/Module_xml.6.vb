@@ -244,8 +244,8 @@ Partial Module Module_xml
     Public Function getView(ByVal device As Integer) As String
         Try
             If settings.SelectNodes("//view").Count = 0 Then
-                For index As Integer = 1 To 4
-                    ' Index 0 is the device element, so children 1 to 4 are mv through sg in the
+                For index As Integer = 1 To 5
+                    ' Index 0 is the device element, so children 1 to 5 are mv through sync in the
                     ' order createSettings writes them. The value returned is "0" whatever device
                     ' was asked for.
                     Dim setNode As XmlNode = settings.SelectSingleNode("//set").ChildNodes(index)
