@@ -190,7 +190,7 @@ Partial Module Module_xml
 
                 If includeValues Then
                     ' The XML is already closed at this point. Any failure while writing the CSV
-                    ' is swallowed without a message.
+                    ' is reported with its own message.
                     Try
                         Dim csvName As String = Path.GetFileName(save.FileName)
                         ' Replaces every ".xml" in the file name, not only the extension.
@@ -201,7 +201,7 @@ Partial Module Module_xml
                             Directory.CreateDirectory(dir)
                         End If
 
-                        Dim file As StreamWriter = My.Computer.FileSystem.OpenTextFileWriter(dir & "\" & csvName, False)
+                        Using file As StreamWriter = My.Computer.FileSystem.OpenTextFileWriter(dir & "\" & csvName, False)
 
                         Dim header As String = ""
                         header = "Time"
@@ -232,8 +232,9 @@ Partial Module Module_xml
                         Next
 
                         file.Close()
+                        End Using
                     Catch ex As Exception
-
+                        MsgBox("Failed to Save CSV Data", MsgBoxStyle.Exclamation)
                     End Try
                 End If
 
