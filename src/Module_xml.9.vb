@@ -159,6 +159,7 @@ Partial Module Module_xml
         legacyDoc.Load(legacyPath)
         Dim newParamNum As Integer = 0
         Dim writer As New XmlTextWriter(savePath, System.Text.Encoding.UTF8)
+        Try
 
         ' True writes standalone="yes" in the declaration.
         writer.WriteStartDocument(True)
@@ -195,9 +196,9 @@ Partial Module Module_xml
                 f.InnerXml = f.InnerXml & "<newKey>" & newParamNum & "</newKey>"
 
                 If (Not groupHeader.Equals("")) Then
-                    ' The header is inserted as markup, not escaped text, so it must parse as XML
+                    ' The header is escaped before it is inserted as markup, so it parses as XML
                     ' content.
-                    f.InnerXml = f.InnerXml & "<groupName>" & groupHeader & "</groupName>"
+                    f.InnerXml = f.InnerXml & "<groupName>" & System.Security.SecurityElement.Escape(groupHeader) & "</groupName>"
                 End If
 
                 writer.WriteStartElement("par")
@@ -240,7 +241,7 @@ Partial Module Module_xml
                 If (Not maxNode.InnerText = "") Then maxNode.InnerText = ""
 
                 If (Not groupHeader.Equals("")) Then
-                    f.InnerXml = f.InnerXml & "<groupName>" & groupHeader & "</groupName>"
+                    f.InnerXml = f.InnerXml & "<groupName>" & System.Security.SecurityElement.Escape(groupHeader) & "</groupName>"
                 End If
 
 
@@ -508,9 +509,11 @@ Partial Module Module_xml
         writer.WriteEndElement() 'end device
 
         writer.WriteEndDocument()
+        Finally
         ' The writer must be closed before the file is reloaded, so the output is complete on
         ' disk.
         writer.Close()
+        End Try
 
 
         'write whitespace on group names and stuff
