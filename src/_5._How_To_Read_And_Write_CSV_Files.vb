@@ -9,7 +9,7 @@ Module Module_CSV
             Dim CSVPath As String = ResourceFolder & "\Codes\Event Code Strings.csv"
 
             If My.Computer.FileSystem.FileExists(CSVPath) Then
-                Dim MyReader As Microsoft.VisualBasic.FileIO.TextFieldParser = My.Computer.FileSystem.OpenTextFieldParser(CSVPath)
+                Using MyReader As Microsoft.VisualBasic.FileIO.TextFieldParser = My.Computer.FileSystem.OpenTextFieldParser(CSVPath)
                 MyReader.TextFieldType = FileIO.FieldType.Delimited
                 MyReader.Delimiters = New String() {","}
                 Dim currentRecord As String()
@@ -21,6 +21,7 @@ Module Module_CSV
                     currentRecord = MyReader.ReadFields()
                     FaultCodes.Add(currentRecord)
                 End While
+                End Using
 
             Else
             End If
