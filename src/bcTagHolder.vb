@@ -187,6 +187,9 @@ Public Class bcTagHolder
                 updatePending = False
             End Try
 
+        Else
+            ' A tag in error cannot be shown, but the holder must be free to be queued again.
+            updatePending = False
         End If
 
     End Sub
