@@ -12,6 +12,7 @@ Public Class FormWrite_IP
     Dim centerForm As Form
 
     Dim enterClicked As Boolean = False
+    Dim closeOnLoad As Boolean = False
 
     Public Sub New(ByVal Parameter As bcViewItem, ByVal parent As Form, ByVal mainForm As FormInterface)
         ' This call is required by the Windows Form Designer.
@@ -47,7 +48,7 @@ Public Class FormWrite_IP
             Else
                 Dim theFormWrite As FormWrite = New FormWrite(Parameter, parent, mainForm)
                 theFormWrite.Show()
-                Me.Close()
+                closeOnLoad = True
             End If
         Catch ex As Exception
 
@@ -124,6 +125,9 @@ Public Class FormWrite_IP
     End Sub
 
     Private Sub form_Load(sender As Object, e As EventArgs) Handles MyBase.Load
+        If closeOnLoad Then
+            Me.Close()
+        End If
     End Sub
 
     ''' <summary>
