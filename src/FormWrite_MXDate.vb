@@ -199,10 +199,9 @@ Public Class FormWrite_MXDate
         Dim newValue As Integer
         Dim validTime As Boolean = False
 
-        If Not IsNumeric(currentText) Then
+        If Not Integer.TryParse(currentText, newValue) Then
             'Not a valid integer number
         Else
-            newValue = Integer.Parse(currentText)
             If newValue >= 0 And newValue <= 23 Then
                 validTime = True
             Else
@@ -225,10 +224,9 @@ Public Class FormWrite_MXDate
         Dim newValue As Integer
         Dim validTime As Boolean = False
 
-        If Not IsNumeric(currentText) Then
+        If Not Integer.TryParse(currentText, newValue) Then
             'Not a valid integer number
         Else
-            newValue = Integer.Parse(currentText)
             If newValue >= 0 And newValue <= 59 Then
                 validTime = True
             Else
@@ -251,10 +249,9 @@ Public Class FormWrite_MXDate
         Dim newValue As Integer
         Dim validTime As Boolean = False
 
-        If Not IsNumeric(currentText) Then
+        If Not Integer.TryParse(currentText, newValue) Then
             'Not a valid integer number
         Else
-            newValue = Integer.Parse(currentText)
             If newValue >= 0 And newValue <= 59 Then
                 validTime = True
             Else
@@ -283,10 +280,9 @@ Public Class FormWrite_MXDate
         Dim newValue As Integer
         Dim validTime As Boolean = False
 
-        If Not IsNumeric(currentText) Then
+        If Not Integer.TryParse(currentText, newValue) Then
             'Not a valid integer number
         Else
-            newValue = Integer.Parse(currentText)
             If newValue >= 1 And newValue <= 12 Then
                 validTime = True
             Else
@@ -308,7 +304,7 @@ Public Class FormWrite_MXDate
         If Not validMonth Then
             'Invalid Month First
         Else
-            If Not IsNumeric(dayText) Then
+            If Not Integer.TryParse(dayText, newValue) Then
                 'Not a valid number
             Else
 
@@ -321,7 +317,6 @@ Public Class FormWrite_MXDate
                         daysInMonth = 29
                 End Select
 
-                newValue = Integer.Parse(dayText)
                 If newValue >= 1 And newValue <= daysInMonth Then
                     validTime = True
                 Else
@@ -345,10 +340,9 @@ Public Class FormWrite_MXDate
         Dim newValue As Integer
         Dim validTime As Boolean = False
 
-        If Not IsNumeric(currentText) Then
+        If Not Integer.TryParse(currentText, newValue) Then
             'Not a valid integer number
         Else
-            newValue = Integer.Parse(currentText)
             If newValue >= 0 And newValue <= 99 Then
                 validTime = True
             ElseIf newValue >= 2000 And newValue <= 2099 Then
