@@ -45,6 +45,18 @@ Public Class MainWindowTests
         End Using
     End Sub
 
+    ''' <summary>A row that was queued when the next read failed is queued again once reads come back.</summary>
+    <Fact>
+    Public Sub ARowQueuedBeforeAReadErrorIsQueuedAgain()
+        Dim holder As New bcTagHolder("40101")
+        holder.tag.Value = 1
+        Assert.True(holder.needsUpdate(True))
+        holder.tag.ErrorCode = MBLink.ERROR_CODES.NOT_CONNECTED
+        holder.update()
+        holder.tag.ErrorCode = MBLink.ERROR_CODES.NONE
+        Assert.True(holder.needsUpdate(True))
+    End Sub
+
     <Fact>
     Public Sub ConnectionMenuConnectsDisconnectsSetsTheRateAndShowsTheInfo()
         Using drive = StartDrive("mv.txt")

@@ -202,6 +202,7 @@ Public Class PanelTests
             Assert.Equal("810027-01-00", getVersion())
             Assert.Equal("Synced", f.lblRunningMx_atSpd.Text)
             Assert.Equal("53 V", f.LblMxV1.Text)
+            Assert.Equal(Color.Green, f.lblRelay1.BackColor)
             Assert.True(f.lblRunningMx_inch.Visible And f.btnMxStart.Visible)
             f.btnMxStart.PerformClick()
             Assert.True(WaitFor(Function() drive.GetValue("40020") = 32769), "start")

@@ -48,6 +48,10 @@ Public Class ReportTests
             Assert.Equal("MX3 Starter , , , , , , , , , , , , , ", csv(0))
             Assert.Contains("Motor,Motor,Motor FLA,90.0 A,10.0 A,40101, , , , , , , , ", csv)
             Assert.Contains("Faults, , , , , , , , , , , , , ", csv)
+            ' A value with a comma, such as an analog scale, stays in its column.
+            File.WriteAllText(Path.Combine(dir, "scale.xml"), "<Report><Data><TabName>IO</TabName><Group>AI</Group><Description>AI1 Scale</Description><CurrentValue>0% 0.0V, 100% 10.0V</CurrentValue><DefaultValue></DefaultValue><Register>40140</Register><Setting>0</Setting></Data></Report>")
+            Messages(Sub() exportReportCsv(Path.Combine(dir, "scale.xml"), dir, "MV Drive", "t", False))
+            Assert.Contains("IO,AI,AI1 Scale,""0% 0.0V, 100% 10.0V"",,40140, , , , , , , , ", File.ReadAllLines(Path.Combine(dir, "scale.csv")))
         End Using
     End Sub
 
