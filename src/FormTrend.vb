@@ -541,7 +541,6 @@ Public Class FormTrend
     End Function
 
     Private Function seriesNameTaken(n As String) As Boolean
-        If Not Chart1.Series.IndexOf(n) = -1 Then Return True
         For Each m As TrendMeter In meters
             If n.Equals(m.displaySeries.Name) Then Return True
         Next
@@ -688,6 +687,8 @@ Public Class FormTrend
             End If
 
             Dim index As Integer = meters.Count
+            ' A later meter starts on the first meter's timeline, set before the worker can see it.
+            ' Left at -1, the worker would fill every step from 0 to now with the current reading.
             SyncLock meters.SyncRoot
                 If meters.Count > 0 Then meter.lastX = meters(0).lastX
                 meters.Add(meter)
@@ -710,9 +711,6 @@ Public Class FormTrend
                 captureNameChosen = True
                 Me.Text = captureName & connectionName
             Else
-                ' A later meter starts on the first meter's timeline. Left at -1, the worker would
-                ' fill every step from 0 to now with the current reading.
-                meter.lastX = meters(0).lastX
                 lblChart.Visible = True
                 cboChart.Visible = True
                 If Not captureNameChosen Then
