@@ -220,7 +220,7 @@ Public Class FormLaunch
             If result = 2 Or result = 9 Then
                 message = "Failed to identify connected device. Select a profile to continue."
                 title = "Unknown Device Version"
-                If (getDevice() = 1 Or getDevice() = 2) And getConnection(getDevice()) = 0 Then
+                If (getDevice() = 1 Or getDevice() = 2) And getConnection() = 0 Then
                     badEPROMCheckSum = True
                 End If
             End If
@@ -307,24 +307,20 @@ Public Class FormLaunch
                     ' Show open file dialog box and process the results
                     Try
                         If dlg.ShowDialog() = Windows.Forms.DialogResult.OK Then
-                            Try
-                                ' A name ending in "(...).xml" is treated as the legacy format,
-                                ' matching how legacy profiles are named.
-                                Dim myRegex As New System.Text.RegularExpressions.Regex("^.+\(.+\).xml$")
-                                Dim myMatch As System.Text.RegularExpressions.Match = myRegex.Match(dlg.FileName)
-                                If myMatch.Success Then
-                                    readLegacyXML(dlg.FileName, DeviceForm)
-                                Else
-                                    readXML(getProfile, dlg.FileName, DeviceForm, noFile, badEPROMCheckSum)
-                                End If
-                                ' A manually chosen file only counts as matching when its version
-                                ' equals the one read from the device.
-                                If getVersionFromFile() = versionStr Then
-                                    profileVersionMatch = True
-                                End If
-                            Catch ex As Exception
-                                Throw
-                            End Try
+                            ' A name ending in "(...).xml" is treated as the legacy format,
+                            ' matching how legacy profiles are named.
+                            Dim myRegex As New System.Text.RegularExpressions.Regex("^.+\(.+\).xml$")
+                            Dim myMatch As System.Text.RegularExpressions.Match = myRegex.Match(dlg.FileName)
+                            If myMatch.Success Then
+                                readLegacyXML(dlg.FileName, DeviceForm)
+                            Else
+                                readXML(getProfile, dlg.FileName, DeviceForm, noFile, badEPROMCheckSum)
+                            End If
+                            ' A manually chosen file only counts as matching when its version
+                            ' equals the one read from the device.
+                            If getVersionFromFile() = versionStr Then
+                                profileVersionMatch = True
+                            End If
                         Else
                             ' Cancelling the dialog re-enables the launcher and returns without
                             ' opening the interface.
