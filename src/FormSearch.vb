@@ -138,9 +138,6 @@ Public Class FormSearch
         ElseIf trendform IsNot Nothing And count_of_terms_found = 0 And IsNumeric(sender.Text) Then
             btnGo.Enabled = True
             btnGo.Visible = True
-        Else
-            btnGo.Enabled = False
-            btnGo.Visible = False
         End If
     End Sub
 
