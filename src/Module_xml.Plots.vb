@@ -231,7 +231,6 @@ Partial Module Module_xml
                             file.WriteLine(line)
                         Next
 
-                        file.Close()
                         End Using
                     Catch ex As Exception
                         MsgBox("Failed to Save CSV Data", MsgBoxStyle.Exclamation)
