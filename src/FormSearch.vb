@@ -153,6 +153,8 @@ Public Class FormSearch
             Dim list As bcView = item.ListView
             If trendform IsNot Nothing Then
                 Dim reg = item.getRegister
+                ' As with Go, the shown bit is one lower than the stored one that addLine takes.
+                If reg.Contains(".") Then reg = reg.Split(".")(0) + "." + CStr(CInt(reg.Split(".")(1)) + 1)
                 If trendform.containsReg(reg) Then
                     ' Cancel adds nothing.
                     Dim result As MsgBoxResult = MsgBox("Already trending " + reg + ". Add duplicate meter?", MsgBoxStyle.OkCancel, "Duplicate Meter")

@@ -43,12 +43,17 @@ Public Class SearchSortTests
             s.ListView1.Items(1).Selected = True
             Handler(s, "listView1_doubleClick", s.ListView1, EventArgs.Empty)
             Assert.False(s.IsDisposed)
+            ' A bit is listed one lower than it is stored, and the meter takes the stored bit.
+            s.CheckBoxParam.Checked = True
+            s.txtName.Text = "auto restart"
+            s.ListView1.Items(1).Selected = True
+            Handler(s, "listView1_doubleClick", s.ListView1, EventArgs.Empty)
             ' A register in no list is added with Add.
             s.txtName.Text = "40407"
             Assert.Equal("", Rows(s))
             s.btnGo.PerformClick()
-            Assert.Equal({"40426", "40407"}, t.meters.Cast(Of FormTrend.TrendMeter).Select(Function(m) m.reg))
-            Assert.True(WaitFor(Function() t.ListView1.Items(1).SubItems(2).Text = "120 "))
+            Assert.Equal({"40426", "40120.3", "40407"}, t.meters.Cast(Of FormTrend.TrendMeter).Select(Function(m) m.reg))
+            Assert.True(WaitFor(Function() t.ListView1.Items(2).SubItems(2).Text = "120 "))
             s.Close()
             TrendTests.CloseTrends()
         End Using
