@@ -163,11 +163,13 @@ Module Module_ingear
             readEnabled = True
             f.ReadBackgroundWorker.RunWorkerAsync()
         Catch ex As Exception
-            ' On failure the loading form is closed only if it is showing. The exception is
-            ' otherwise dropped.
+            ' On failure the loading form is closed only if it is showing; the launcher has already
+            ' asked about an offline start. Otherwise the user is told that the connect failed.
             If f.loading Then
                 f.loading = False
                 FormLoading.Close()
+            Else
+                MsgBox(ex.Message, MsgBoxStyle.OkOnly, "Failed to Connect")
             End If
         End Try
     End Sub
@@ -306,12 +308,12 @@ Module Module_ingear
             ' Bit suffixes count from 1: ".1" is mask 1 and ".3" is mask 4.
             Dim bitMask As Integer = 2 ^ bitPos
             Dim word As Integer = wordTag.Value
-            ' Adding or subtracting the mask is only right when the bit currently differs from
-            ' value. The early exit above ensures that when bitTag.Value is known.
+            ' Setting or clearing the mask leaves the other bits as they are, even when bitTag has
+            ' not been read yet.
             If value Then
-                word += bitMask
+                word = word Or bitMask
             Else
-                word -= bitMask
+                word = word And Not bitMask
             End If
             WriteRegister(wordTag, word, delay)
         Catch ex As Exception

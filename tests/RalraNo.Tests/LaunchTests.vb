@@ -140,6 +140,8 @@ Public Class LaunchTests
         If profileFile.Contains("(") Then readLegacyXML(fileName, f) Else readXML(getProfile(), fileName, f, False)
         Assert.Equal(version, getVersionFromFile())
         f.Show()
+        ' As the launcher does, the window is loading when it connects.
+        f.loading = True
         Connect(f)
         Assert.True(f.parView1.Items.Count > 0)
         Assert.Equal("Disconnected", f.lblConnection.Text)

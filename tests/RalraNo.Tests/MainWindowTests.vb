@@ -91,6 +91,14 @@ Public Class MainWindowTests
             Dim info As FormConnectionInfo = Application.OpenForms.OfType(Of FormConnectionInfo)().Single()
             Assert.Equal("TCP 127.0.0.1:" & drive.Port & "|1|Connected|810041-05-09|810041-05-09|Yes|250 ms", info.LblValues.Text.Replace(Environment.NewLine, "|"))
             info.Close()
+
+            ' With the drive gone, Connect says that it failed.
+            f.ConnectionToolStripMenuItem.ShowDropDown()
+            f.DisconnectToolStripMenuItem.PerformClick()
+            Assert.True(WaitFor(Function() Not f.ReadBackgroundWorker.IsBusy), "worker stops again")
+            drive.Dispose()
+            f.ConnectionToolStripMenuItem.ShowDropDown()
+            Assert.Equal("Failed to Connect", ShownMessageBox(Sub() f.ConnectToolStripMenuItem.PerformClick()))
         End Using
     End Sub
 

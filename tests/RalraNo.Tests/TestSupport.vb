@@ -105,6 +105,23 @@ Friend Module TestSupport
         target.GetType().GetMethod(name, Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(target, {sender, e})
     End Sub
 
+    ''' <summary>Runs the action and closes the message box that it shows; the box's title, or "".</summary>
+    Friend Function ShownMessageBox(action As Action) As String
+        Dim title As String = ""
+        Dim known As List(Of Form) = Application.OpenForms.Cast(Of Form)().ToList()
+        Using timer As New System.Windows.Forms.Timer With {.Interval = 100}
+            AddHandler timer.Tick, Sub()
+                                       For Each box As Form In Application.OpenForms.Cast(Of Form)().Except(known).ToList()
+                                           title = box.Text
+                                           box.Close()
+                                       Next
+                                   End Sub
+            timer.Start()
+            action()
+        End Using
+        Return title
+    End Function
+
     Friend Function Row(list As ListView, register As String) As ListViewItem
         For Each item As ListViewItem In list.Items
             If item.SubItems(item.SubItems.Count - 1).Text = register Then Return item
