@@ -98,7 +98,7 @@ Public Class MainWindowTests
             Assert.True(WaitFor(Function() Not f.ReadBackgroundWorker.IsBusy), "worker stops again")
             drive.Dispose()
             f.ConnectionToolStripMenuItem.ShowDropDown()
-            Assert.Equal("Failed to Connect", ShownMessageBox(Sub() f.ConnectToolStripMenuItem.PerformClick()))
+            Assert.Equal({"Failed to Connect"}, Messages(Sub() f.ConnectToolStripMenuItem.PerformClick()))
         End Using
     End Sub
 

@@ -85,23 +85,4 @@ Public Class ReportTests
             Assert.True(Directory.Exists(AppDataFolder & "\reports"))
         End Using
     End Sub
-
-    ''' <summary>
-    ''' Runs a job whose Process.Start has no desktop to hand the file to on this machine; the
-    ''' program's caught failure message is closed at once. Returns the captions shown.
-    ''' </summary>
-    Private Function Messages(job As Action) As List(Of String)
-        Dim shown As New List(Of String)
-        Using t As New Timer With {.Interval = 50}
-            AddHandler t.Tick, Sub()
-                                   For Each box As Form In Application.OpenForms.OfType(Of Form)().Where(Function(x) x.Modal).ToList()
-                                       shown.Add(box.Text)
-                                       box.Close()
-                                   Next
-                               End Sub
-            t.Start()
-            job()
-        End Using
-        Return shown
-    End Function
 End Class

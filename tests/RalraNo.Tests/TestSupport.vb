@@ -105,21 +105,22 @@ Friend Module TestSupport
         target.GetType().GetMethod(name, Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(target, {sender, e})
     End Sub
 
-    ''' <summary>Runs the action and closes the message box that it shows; the box's title, or "".</summary>
-    Friend Function ShownMessageBox(action As Action) As String
-        Dim title As String = ""
-        Dim known As List(Of Form) = Application.OpenForms.Cast(Of Form)().ToList()
-        Using timer As New System.Windows.Forms.Timer With {.Interval = 100}
-            AddHandler timer.Tick, Sub()
-                                       For Each box As Form In Application.OpenForms.Cast(Of Form)().Except(known).ToList()
-                                           title = box.Text
-                                           box.Close()
-                                       Next
-                                   End Sub
-            timer.Start()
-            action()
+    ''' <summary>
+    ''' Runs a job and closes each message box that it shows at once. Returns the captions shown.
+    ''' </summary>
+    Friend Function Messages(job As Action) As List(Of String)
+        Dim shown As New List(Of String)
+        Using t As New System.Windows.Forms.Timer With {.Interval = 50}
+            AddHandler t.Tick, Sub()
+                                   For Each box As Form In Application.OpenForms.OfType(Of Form)().Where(Function(x) x.Modal).ToList()
+                                       shown.Add(box.Text)
+                                       box.Close()
+                                   Next
+                               End Sub
+            t.Start()
+            job()
         End Using
-        Return title
+        Return shown
     End Function
 
     Friend Function Row(list As ListView, register As String) As ListViewItem
